@@ -1,0 +1,34 @@
+Imports Newtonsoft.Json
+
+
+Public Class Info_Tooltips
+    Dim today_weather As TodayWeather
+    Dim local_weather_forecast As LocalWeatherForecast
+
+    Private Sub Info_Tooltips_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Try
+            show_timer.Enabled = True
+            show_timer.Interval = 2500
+            ' Places the unit just inside the auto-sized temperature's right edge: X 89 plus width
+            ' 68, less 5, gives 152.
+            Me.lbl_degree.Location = New Point((Me.lbl_Temp.Location.X) + Me.lbl_Temp.Width - 5, Me.lbl_degree.Location.Y)
+            Me.lbl_rh.Location = New Point((Me.lbl_Temp.Location.X) + Me.lbl_Temp.Width - 5, Me.lbl_rh.Location.Y)
+        Catch ex As Exception
+
+        End Try
+    End Sub
+
+    Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles show_timer.Tick
+        ' Stopping first makes the popup hide once, 2.5 s after loading.
+        show_timer.Stop()
+        Me.Hide()
+    End Sub
+
+    Public Sub New()
+        ' This call is required by the designer.
+        InitializeComponent()
+        ' Add any initialization after the InitializeComponent() call.
+        Me.Text = Translate.translate("tpg_wxinfo")
+        Me.Icon = My.Resources.dorteto_online
+    End Sub
+End Class
