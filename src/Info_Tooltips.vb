@@ -24,6 +24,9 @@ Public Class Info_Tooltips
         Me.Hide()
     End Sub
 
+    Public Sub UpdateInfoContent(ByVal today_weather As TodayWeather, ByVal local_weather_forecast As LocalWeatherForecast)
+    End Sub
+
     Public Sub New()
         ' This call is required by the designer.
         InitializeComponent()

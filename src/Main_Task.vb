@@ -48,6 +48,10 @@ Public Class Main_Task
     Public Shared popNoti As Notification_Center_Form
     Public Shared ptNotiCtr As Point
 
+    Public Shared Sub setNotiPop(ByVal x As Integer, ByVal y As Integer)
+        ptNotiCtr = New Point(x, y)
+    End Sub
+
     Public Sub New(ByVal main_icon As NotifyIcon)
         notify_icon = main_icon
         tooltip_form = New Main_ToolTip_Form
@@ -167,7 +171,7 @@ Public Class Main_Task
                             LocateAWSStation(s_key.lat, s_key.lon)
                             Dim s_mapkey = aws_mapping(aws_key)
                             aws_data_downloaded = New Dictionary(Of String, String)
-                            aws_data_manned = web_client.DownloadString(config("aws_data_url") + s_mapkey(0))
+                            aws_data_manned = web_client.DownloadString(Config.config("aws_data_url") + s_mapkey(0))
                             ' 65279 is U+FEFF, the byte order mark; stripping it keeps the first
                             ' field of the text readable by the parsers. An empty response makes
                             ' Chars(0) throw, which lands in the retry Catch below.
@@ -181,7 +185,7 @@ Public Class Main_Task
                             If aws_data_downloaded.ContainsKey(s_mapkey(1)) Then
                                 aws_data_auto = aws_data_downloaded(s_mapkey(1))
                             Else
-                                aws_data_auto = web_client.DownloadString(config("aws_data_url") + s_mapkey(1))
+                                aws_data_auto = web_client.DownloadString(Config.config("aws_data_url") + s_mapkey(1))
                                 If Convert.ToInt32(aws_data_auto.Chars(0)) = 65279 Then
                                     aws_data_auto = aws_data_auto.Remove(0, 1)
                                 End If
@@ -191,7 +195,7 @@ Public Class Main_Task
                             If aws_data_downloaded.ContainsKey(s_mapkey(2)) Then
                                 aws_data_auto_mkk = aws_data_downloaded(s_mapkey(2))
                             Else
-                                aws_data_auto_mkk = web_client.DownloadString(config("aws_data_url") + s_mapkey(2))
+                                aws_data_auto_mkk = web_client.DownloadString(Config.config("aws_data_url") + s_mapkey(2))
                                 If Convert.ToInt32(aws_data_auto_mkk.Chars(0)) = 65279 Then
                                     aws_data_auto_mkk = aws_data_auto_mkk.Remove(0, 1)
                                 End If
@@ -201,7 +205,7 @@ Public Class Main_Task
                             If aws_data_downloaded.ContainsKey(s_mapkey(3)) Then
                                 aws_data_auto_mk = aws_data_downloaded(s_mapkey(3))
                             Else
-                                aws_data_auto_mk = web_client.DownloadString(config("aws_data_url") + s_mapkey(3))
+                                aws_data_auto_mk = web_client.DownloadString(Config.config("aws_data_url") + s_mapkey(3))
                                 If Convert.ToInt32(aws_data_auto_mk.Chars(0)) = 65279 Then
                                     aws_data_auto_mk = aws_data_auto_mk.Remove(0, 1)
                                 End If
@@ -211,7 +215,7 @@ Public Class Main_Task
                             If aws_data_downloaded.ContainsKey(s_mapkey(4)) Then
                                 aws_data_auto_aws = aws_data_downloaded(s_mapkey(4))
                             Else
-                                aws_data_auto_aws = web_client.DownloadString(config("aws_data_url") + s_mapkey(4))
+                                aws_data_auto_aws = web_client.DownloadString(Config.config("aws_data_url") + s_mapkey(4))
                                 If Convert.ToInt32(aws_data_auto_aws.Chars(0)) = 65279 Then
                                     aws_data_auto_aws = aws_data_auto_aws.Remove(0, 1)
                                 End If
@@ -221,16 +225,16 @@ Public Class Main_Task
                             aws_rainfall_data = MergeAWSData(aws_data_manned, aws_data_auto, aws_data_auto_mkk, aws_data_auto_mk, aws_data_auto_aws)
 
                             'DORTETO
-                            aws_station_set = config("default_aws_station_list").Split(",")
-                            today_forecast_temp = web_client.DownloadString(config("aws_data_url") + aws_station_set(0))
+                            aws_station_set = Config.config("default_aws_station_list").Split(",")
+                            today_forecast_temp = web_client.DownloadString(Config.config("aws_data_url") + aws_station_set(0))
                             If Convert.ToInt32(today_forecast_temp.Chars(0)) = 65279 Then
                                 today_forecast_temp = today_forecast_temp.Remove(0, 1)
                             End If
-                            forecat_mid = web_client.DownloadString(config("aws_data_url") + aws_station_set(1))
+                            forecat_mid = web_client.DownloadString(Config.config("aws_data_url") + aws_station_set(1))
                             If Convert.ToInt32(forecat_mid.Chars(0)) = 65279 Then
                                 forecat_mid = forecat_mid.Remove(0, 1)
                             End If
-                            forecat_mid_temp = web_client.DownloadString(config("aws_data_url") + aws_station_set(2))
+                            forecat_mid_temp = web_client.DownloadString(Config.config("aws_data_url") + aws_station_set(2))
                             If Convert.ToInt32(forecat_mid_temp.Chars(0)) = 65279 Then
                                 forecat_mid_temp = forecat_mid_temp.Remove(0, 1)
                             End If
@@ -238,9 +242,9 @@ Public Class Main_Task
 
                             ' The URL keys take the language as a suffix, for example
                             ' "uv_data_url_en".
-                            uv_data = web_client.DownloadString(config("uv_data_url_" + UserSettings.user_settings.selected_language))
-                            rainfall_data = web_client.DownloadString(config("rainfall_data_url"))
-                            local_weather_forecast_data = web_client.DownloadString(config("local_weather_forecast_url_" + UserSettings.user_settings.selected_language))
+                            uv_data = web_client.DownloadString(Config.config("uv_data_url_" + UserSettings.user_settings.selected_language))
+                            rainfall_data = web_client.DownloadString(Config.config("rainfall_data_url"))
+                            local_weather_forecast_data = web_client.DownloadString(Config.config("local_weather_forecast_url_" + UserSettings.user_settings.selected_language))
                             web_client.Dispose()
                             'notify data download completed
                             main_form.Invoke(ui_task_delegate, Main_Task.DOWNLOAD_COMPLETE, Nothing, Nothing)

@@ -90,6 +90,8 @@ Public Partial Class Main_ToolTip_Form
 
         End Try
     End Sub
+    Public Sub UpdateContent(ByVal today_weather As TodayWeather, ByVal local_weather_forecast As LocalWeatherForecast)
+    End Sub
     Sub UpdateActiveWarningIcons()
         Try
             Dim warnings() As PictureBox = {pbx_warn_1, pbx_warn_2, pbx_warn_3, pbx_warn_4, pbx_warn_5, pbx_warn_6}

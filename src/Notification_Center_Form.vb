@@ -195,9 +195,9 @@ Public Class Notification_Center_Form
                             If UserSettings.user_settings.selected_language = "en" Then
                                 ' English puts the AM/PM marker after the time. Other languages
                                 ' use zh-HK with the marker before the time.
-                                .Text = NotificationMessage.issue_time.ToString("dd/MM/yyyy  hh:mm tt", Globalization.CultureInfo.CreateSpecificCulture("en-GB"))
+                                .Text = NotificationMessage.issue_time.Value.ToString("dd/MM/yyyy  hh:mm tt", Globalization.CultureInfo.CreateSpecificCulture("en-GB"))
                             Else
-                                .Text = NotificationMessage.issue_time.ToString("dd/MM/yyyy  tt hh:mm", Globalization.CultureInfo.CreateSpecificCulture("zh-HK"))
+                                .Text = NotificationMessage.issue_time.Value.ToString("dd/MM/yyyy  tt hh:mm", Globalization.CultureInfo.CreateSpecificCulture("zh-HK"))
                             End If
                             .TextAlign = ContentAlignment.TopCenter
                             .Padding = New Padding(0, 10, 0, 0)

@@ -1,0 +1,18 @@
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+Public Class StartupTests
+    <Fact>
+    Public Sub CommonLoadsEveryImageTableFromTheResources()
+        Assert.Equal(29, Common.weather_images.Count)
+        Assert.Equal(29, Common.gov_weather_images.Count)
+        Assert.Equal(11, Common.wind_images.Count)
+        Assert.Equal(24, Common.warning_images.Count)
+        Assert.Equal(23, Common.cancel_warning_images.Count)
+        For Each table In {Common.weather_images, Common.gov_weather_images, Common.wind_images, Common.warning_images, Common.cancel_warning_images}
+            For Each kvp In table
+                Assert.True(kvp.Value IsNot Nothing, "no image for " & kvp.Key)
+            Next
+        Next
+        Assert.True(IO.Directory.Exists(Common.satellite_image_path))
+    End Sub
+End Class
