@@ -1,3 +1,5 @@
+Imports System.Drawing
+
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 Public Class StartupTests
@@ -14,5 +16,7 @@ Public Class StartupTests
             Next
         Next
         Assert.True(IO.Directory.Exists(Common.satellite_image_path))
+        ' Main_Task's shared sound player reads the alert_long sound resource.
+        Assert.Equal(Point.Empty, Main_Task.ptNotiCtr)
     End Sub
 End Class
