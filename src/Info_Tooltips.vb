@@ -24,7 +24,25 @@ Public Class Info_Tooltips
         Me.Hide()
     End Sub
 
+    ''' <summary>
+    ''' The hover popup's short form of the weather panel.
+    ''' </summary>
     Public Sub UpdateInfoContent(ByVal today_weather As TodayWeather, ByVal local_weather_forecast As LocalWeatherForecast)
+        Try
+            Me.today_weather = today_weather
+            Me.local_weather_forecast = local_weather_forecast
+            gbx_infoTooptips.Text = UserLocation.location_list(UserSettings.user_settings.selected_region).name
+            lbl_Temp.Text = Main_ToolTip_Form.ShowValue(today_weather.temp, "0.0")
+            lbl_rh.Text = "/ " & Main_ToolTip_Form.ShowValue(today_weather.rh, "0") & " %"
+            lbl_uv.Text = Translate.translate("uv_index") & " " & Main_ToolTip_Form.ShowValue(today_weather.uv, "0")
+            If today_weather.update_time.HasValue Then
+                lbl_aws_updatetime.Text = today_weather.update_time.Value.ToString(Translate.translate("last_update_time"), Common.format)
+            End If
+            If Common.weather_images.ContainsKey(local_weather_forecast.weather_icon_1) Then pbx_weather_1.Image = Common.weather_images(local_weather_forecast.weather_icon_1)
+            If Common.weather_images.ContainsKey(local_weather_forecast.weather_icon_2) Then pbx_weather_2.Image = Common.weather_images(local_weather_forecast.weather_icon_2)
+        Catch ex As Exception
+            Helper.WriteToErrorLog("ERROR", "info_tooltips", ex.ToString)
+        End Try
     End Sub
 
     Public Sub New()

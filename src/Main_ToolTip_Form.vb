@@ -90,8 +90,54 @@ Public Partial Class Main_ToolTip_Form
 
         End Try
     End Sub
+    ''' <summary>
+    ''' Shows the weather Main_Task downloaded. A reading that is Nothing shows as "--".
+    ''' </summary>
     Public Sub UpdateContent(ByVal today_weather As TodayWeather, ByVal local_weather_forecast As LocalWeatherForecast)
+        Try
+            Me.today_weather = today_weather
+            Me.local_weather_forecast = local_weather_forecast
+
+            gbx_weather.Text = UserLocation.location_list(UserSettings.user_settings.selected_region).name
+            If today_weather.update_time.HasValue Then
+                lbl_aws_updatetime.Text = today_weather.update_time.Value.ToString(Translate.translate("last_update_time"), Common.format)
+            End If
+
+            lbl_Temp.Text = ShowValue(today_weather.temp, "0.0")
+            lbl_rh.Text = "/ " & ShowValue(today_weather.rh, "0") & " %"
+            Dim temp_color As Color = If(today_weather.is_temp_rh_grey, Color.Gray, Color.Black)
+            lbl_Temp.ForeColor = temp_color
+            lbl_degree.ForeColor = temp_color
+            lbl_rh.ForeColor = temp_color
+
+            lbl_wind_spd.Text = ShowValue(today_weather.wind_speed, "0")
+            lbl_wind_desc.Text = Translate.translate("wind_gust") & " " & ShowValue(today_weather.wind_gust, "0")
+            If today_weather.wind_direction IsNot Nothing AndAlso Common.wind_images.ContainsKey(today_weather.wind_direction) Then
+                pbx_wind_direction.Image = Common.wind_images(today_weather.wind_direction)
+            Else
+                pbx_wind_direction.Image = Common.wind_images("blank")
+            End If
+            Dim wind_color As Color = If(today_weather.is_wind_grey, Color.Gray, Color.Black)
+            lbl_wind_spd.ForeColor = wind_color
+            lbl_wind_desc.ForeColor = wind_color
+
+            lbl_uv.Text = Translate.translate("uv_index") & " " & ShowValue(today_weather.uv, "0") & If(today_weather.uv_desc Is Nothing, "", " (" & today_weather.uv_desc & ")")
+            lbl_rainfall.Text = " " & ShowValue(today_weather.rainfall, "0") & " " & Translate.translate("rainfall_unit")
+
+            If Common.weather_images.ContainsKey(local_weather_forecast.weather_icon_1) Then pbx_weather_1.Image = Common.weather_images(local_weather_forecast.weather_icon_1)
+            If Common.weather_images.ContainsKey(local_weather_forecast.weather_icon_2) Then pbx_weather_2.Image = Common.weather_images(local_weather_forecast.weather_icon_2)
+            Label1.Text = local_weather_forecast.desc
+            txt_local_weather_forecast_content.Text = local_weather_forecast.desc
+        Catch ex As Exception
+            Helper.WriteToErrorLog("ERROR", "main_tooltip_form", ex.ToString)
+        End Try
+        UpdateActiveWarningIcons()
     End Sub
+
+    Public Shared Function ShowValue(ByVal value As Double?, ByVal format As String) As String
+        If value.HasValue Then Return value.Value.ToString(format, Common.format)
+        Return "--"
+    End Function
     Sub UpdateActiveWarningIcons()
         Try
             Dim warnings() As PictureBox = {pbx_warn_1, pbx_warn_2, pbx_warn_3, pbx_warn_4, pbx_warn_5, pbx_warn_6}

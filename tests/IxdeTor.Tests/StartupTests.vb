@@ -1,5 +1,3 @@
-Imports System.Drawing
-
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 Public Class StartupTests
