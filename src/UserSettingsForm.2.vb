@@ -256,9 +256,9 @@ Partial Public Class UserSettingsForm
 
     ''' <summary>
     ''' Copies the form's state into change_user_settings only. user_settings is updated by the
-    ''' caller.
+    ''' caller. Returns False when the proxy port is not a number, so the form stays open.
     ''' </summary>
-    Private Sub KeepSettings()
+    Private Function KeepSettings() As Boolean
         Try
             For Each key In function_process_list.Keys
                 Dim box As CheckBox = function_process_list.Item(key)
@@ -282,8 +282,8 @@ Partial Public Class UserSettingsForm
             Next
 
             If chkProxyAddress.Checked = True Then UserSettings.change_user_settings.strProxyAddress = txtProxyAddress.Text Else UserSettings.change_user_settings.strProxyAddress = ""
-            ' A non-numeric port shows a message and leaves strProxyPort as it was. An unchecked
-            ' port is stored as 1.
+            ' A non-numeric port shows a message and stops the save. An unchecked port is stored
+            ' as 1.
             If chkProxyPort.Checked = True Then
                 If IsNumeric(txtProxyPort.Text) = True Then
                     ' CInt throws on a value outside the Integer range. The Catch then logs it,
@@ -291,6 +291,7 @@ Partial Public Class UserSettingsForm
                     UserSettings.change_user_settings.strProxyPort = CInt(txtProxyPort.Text)
                 Else
                     MessageBox.Show(Translate.translate("proxy_port_error"))
+                    Return False
                 End If
             Else
                 UserSettings.change_user_settings.strProxyPort = 1
@@ -311,7 +312,8 @@ Partial Public Class UserSettingsForm
         Catch ex As Exception
             Helper.WriteToErrorLog("ERROR", " UserSettingsForm_Form", ex.ToString)
         End Try
-    End Sub
+        Return True
+    End Function
 
     Private Sub btn_Click(sender As Object, e As EventArgs) Handles btn_cancel.Click, btn_save.Click
         ' Both buttons share this handler, and sender is compared by reference to tell them apart.
@@ -328,7 +330,7 @@ Partial Public Class UserSettingsForm
         End If
         Try
             If sender Is btn_save Then
-                KeepSettings()
+                If Not KeepSettings() Then Return
 
                 Dim location_changed As Boolean = False
                 ' The change is detected by comparing the pending settings with the current ones.
@@ -356,7 +358,7 @@ Partial Public Class UserSettingsForm
                 If Common.is_online = True Then Common.main_form.TriggerTask()
                 If location_changed = True Then
                     Common.main_form.main_task.ResetTask()
-                    Common.main_form.rainfall_nowcast_task.StartTask()
+                    Common.main_form.rainfall_nowcast_task?.StartTask()
 
                 End If
                 ' If both the location and the lead time changed, StartTask runs a second time

@@ -125,6 +125,8 @@ Public Class frmStarter
 
             ' With no location selected the index is -1 and Values throws. The catch then leaves
             ' selected_region unchanged, but the function ids above are already applied.
+            UserSettings.change_user_settings.notificaiton_pop = Me.chkWxwarnPopup.Checked
+            UserSettings.change_user_settings.notificaiton_sound = Me.chkWxwarnSound.Checked
             UserSettings.change_user_settings.selected_region = UserLocation.location_list.Values(Me.cbx_location.SelectedIndex).id
 
 
@@ -207,7 +209,7 @@ Public Class frmStarter
             If is_change_region Then
 
                 main_form.main_task.ResetTask()
-                main_form.rainfall_nowcast_task.StartTask()
+                main_form.rainfall_nowcast_task?.StartTask()
             End If
 
             Me.Close()

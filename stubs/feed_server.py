@@ -3,7 +3,9 @@
 resource names, from the sample feeds in stubs/feeds/.
 
 Text feeds may hold clock placeholders, filled in Hong Kong time (UTC+8) when served:
-  {{now|FMT}}, {{now-30m|FMT}}, {{now+2d|FMT}}   FMT is a strftime format.
+  {{now|FMT}}, {{now-30m|FMT}}, {{now+2d|FMT}}   the time of serving; FMT is a strftime format
+  {{seen|FMT}}, {{seen-20m|FMT}}                 the time this line was first served, so an
+                                                 unchanged line (a warning, a tip) keeps its time
 Besides plain files it answers:
   /nowcast/<lat>_<lon>.xml      feeds/nowcast/<lat>_<lon>.xml if there is one, else feeds/nowcast.txt
   /warndesc/<CODE>_<lang>.txt   the CODE line of feeds/warning_desc_<lang>.txt (404 when absent)
@@ -16,19 +18,24 @@ import datetime, http.server, os, re, sys, urllib.parse
 
 FEEDS = os.path.join(os.path.dirname(os.path.abspath(__file__)), "feeds")
 HKT = datetime.timezone(datetime.timedelta(hours=8))
-PLACEHOLDER = re.compile(r"\{\{now(?:([+-]\d+)([md]))?\|([^}]*)\}\}")
+PLACEHOLDER = re.compile(r"\{\{(now|seen)(?:([+-]\d+)([md]))?\|([^}]*)\}\}")
+first_seen = {}
 
 
 def fill(text):
     now = datetime.datetime.now(HKT)
 
-    def one(m):
-        t = now
-        if m.group(1):
-            n = int(m.group(1))
-            t += datetime.timedelta(minutes=n) if m.group(2) == "m" else datetime.timedelta(days=n)
-        return t.strftime(m.group(3))
-    return PLACEHOLDER.sub(one, text)
+    def line(text_line):
+        seen = first_seen.setdefault(text_line, now)
+
+        def one(m):
+            t = now if m.group(1) == "now" else seen
+            if m.group(2):
+                n = int(m.group(2))
+                t += datetime.timedelta(minutes=n) if m.group(3) == "m" else datetime.timedelta(days=n)
+            return t.strftime(m.group(4))
+        return PLACEHOLDER.sub(one, text_line)
+    return "".join(line(l) for l in text.splitlines(True))
 
 
 def read(*parts):

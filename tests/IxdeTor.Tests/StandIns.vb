@@ -1,12 +1,14 @@
 Imports System.Diagnostics
 Imports System.IO
+Imports System.Reflection
 
 ''' <summary>
-''' Starts the stand-in feed server from stubs/ once for the whole test run, on the port the
-''' config resource names, and pumps the UI thread while the program's own task threads work.
+''' Starts the stand-ins from stubs/ once for the whole test run, on the addresses the config
+''' resource names, and pumps the UI thread while the program's own task threads work.
 ''' </summary>
 Public Module StandIns
     Private feed_server As Process
+    Private time_server As Process
 
     Public ReadOnly Property RepoRoot As String
         Get
@@ -18,12 +20,17 @@ Public Module StandIns
         End Get
     End Property
 
+    Private Function StartStub(ByVal script As String, ByVal port As Integer) As Process
+        Dim stub = Process.Start(New ProcessStartInfo("python3", """" & Path.Combine(RepoRoot, "stubs", script) & """ " & port) With {.UseShellExecute = False, .RedirectStandardError = True})
+        AddHandler stub.ErrorDataReceived, Sub(s, e) Return
+        stub.BeginErrorReadLine()
+        AddHandler AppDomain.CurrentDomain.ProcessExit, Sub(s, e) stub.Kill()
+        Return stub
+    End Function
+
     Public Sub StartFeedServer()
         If feed_server IsNot Nothing Then Return
-        feed_server = Process.Start(New ProcessStartInfo("python3", """" & Path.Combine(RepoRoot, "stubs", "feed_server.py") & """ 8931") With {.UseShellExecute = False, .RedirectStandardError = True})
-        AddHandler feed_server.ErrorDataReceived, Sub(s, e) Return
-        feed_server.BeginErrorReadLine()
-        AddHandler AppDomain.CurrentDomain.ProcessExit, Sub(s, e) feed_server.Kill()
+        feed_server = StartStub("feed_server.py", 8931)
         Dim deadline = DateTime.Now.AddSeconds(10)
         Do
             Try
@@ -36,6 +43,17 @@ Public Module StandIns
                 Threading.Thread.Sleep(200)
             End Try
         Loop
+    End Sub
+
+    ''' <summary>
+    ''' The NTP stand-in on UDP 123, reached as stdtime.gov.hk through a hosts entry, as README's
+    ''' start command sets it up.
+    ''' </summary>
+    Public Sub StartTimeServer()
+        If time_server IsNot Nothing Then Return
+        If Not File.ReadAllText("/etc/hosts").Contains("stdtime.gov.hk") Then File.AppendAllText("/etc/hosts", "127.0.0.1 stdtime.gov.hk" & vbLf)
+        time_server = StartStub("ntp_server.py", 123)
+        Threading.Thread.Sleep(500)
     End Sub
 
     ''' <summary>
@@ -59,6 +77,47 @@ Public Module StandIns
         End If
         Return Common.main_form
     End Function
+
+    ''' <summary>
+    ''' Stops every task the main form started and forgets it, as the exit menu item does.
+    ''' </summary>
+    Public Sub StopTasks(ByVal form As MainForm)
+        For Each task As Object In {form.sevendays_forecast_task, form.warning_task, form.special_weather_tips_task, form.satellite_task, form.radar_task, form.tc_track_task, form.weather_tips_task, form.rainfall_nowcast_task, form.main_task}
+            If task IsNot Nothing Then task.StopTask()
+        Next
+        form.sevendays_forecast_task = Nothing : form.warning_task = Nothing : form.special_weather_tips_task = Nothing
+        form.satellite_task = Nothing : form.radar_task = Nothing : form.tc_track_task = Nothing
+        form.weather_tips_task = Nothing : form.rainfall_nowcast_task = Nothing : form.main_task = Nothing
+    End Sub
+
+    ''' <summary>
+    ''' Answers each message box that opens while the UI thread is pumped, and keeps its text.
+    ''' </summary>
+    Public Function AnswerMessageBoxes(ByVal answer As DialogResult) As List(Of String)
+        answer_texts = New List(Of String)
+        box_answer = answer
+        If answer_timer Is Nothing Then
+            answer_timer = New Timer With {.Interval = 100}
+            AddHandler answer_timer.Tick, Sub()
+                                              For Each box As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList()
+                                                  answer_texts.Add(CStr(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box)))
+                                                  box.DialogResult = box_answer
+                                              Next
+                                          End Sub
+            answer_timer.Start()
+        End If
+        Return answer_texts
+    End Function
+    Private answer_timer As Timer
+    Private answer_texts As New List(Of String)
+    Private box_answer As DialogResult
+
+    ''' <summary>
+    ''' Raises a control's Click as a mouse click on it would.
+    ''' </summary>
+    Public Sub ClickOn(ByVal target As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, {EventArgs.Empty})
+    End Sub
 
     Public Function PumpUntil(ByVal done As Func(Of Boolean), Optional ByVal seconds As Integer = 20) As Boolean
         Dim deadline = DateTime.Now.AddSeconds(seconds)
