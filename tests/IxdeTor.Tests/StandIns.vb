@@ -21,10 +21,11 @@ Public Module StandIns
     End Property
 
     Private Function StartStub(ByVal script As String, ByVal port As Integer) As Process
-        Dim stub = Process.Start(New ProcessStartInfo("python3", """" & Path.Combine(RepoRoot, "stubs", script) & """ " & port) With {.UseShellExecute = False, .RedirectStandardError = True})
-        AddHandler stub.ErrorDataReceived, Sub(s, e) Return
+        Dim stub = Process.Start(New ProcessStartInfo("python3", """" & Path.Combine(RepoRoot, "stubs", script) & """ " & port) With {.UseShellExecute = False, .RedirectStandardError = True, .RedirectStandardOutput = True})
         stub.BeginErrorReadLine()
-        AddHandler AppDomain.CurrentDomain.ProcessExit, Sub(s, e) stub.Kill()
+        stub.BeginOutputReadLine()
+        ' The tests run in their own application domain, which is unloaded before the process ends.
+        AddHandler AppDomain.CurrentDomain.DomainUnload, Sub(s, e) If Not stub.HasExited Then stub.Kill()
         Return stub
     End Function
 
@@ -53,7 +54,22 @@ Public Module StandIns
         If time_server IsNot Nothing Then Return
         If Not File.ReadAllText("/etc/hosts").Contains("stdtime.gov.hk") Then File.AppendAllText("/etc/hosts", "127.0.0.1 stdtime.gov.hk" & vbLf)
         time_server = StartStub("ntp_server.py", 123)
-        Threading.Thread.Sleep(500)
+        Dim deadline = DateTime.Now.AddSeconds(10)
+        Using probe As New Net.Sockets.UdpClient("127.0.0.1", 123)
+            probe.Client.ReceiveTimeout = 200
+            Dim request(47) As Byte
+            request(0) = &H1B
+            Do
+                Try
+                    probe.Send(request, 48)
+                    Dim from As Net.IPEndPoint = Nothing
+                    probe.Receive(from)
+                    Return
+                Catch ex As Net.Sockets.SocketException
+                    If DateTime.Now > deadline Then Throw
+                End Try
+            Loop
+        End Using
     End Sub
 
     ''' <summary>
@@ -74,6 +90,8 @@ Public Module StandIns
         If Common.main_form Is Nothing Then
             Common.main_form = New MainForm
             Dim handle = Common.main_form.Handle
+            ' A message box no test expects is answered Yes rather than left waiting.
+            AnswerMessageBoxes(DialogResult.Yes)
         End If
         Return Common.main_form
     End Function

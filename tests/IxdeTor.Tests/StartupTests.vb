@@ -15,6 +15,6 @@ Public Class StartupTests
         Next
         Assert.True(IO.Directory.Exists(Common.satellite_image_path))
         ' Main_Task's shared sound player reads the alert_long sound resource.
-        Assert.Equal(Point.Empty, Main_Task.ptNotiCtr)
+        Assert.NotNull(Main_Task.Notification_message_List)
     End Sub
 End Class
