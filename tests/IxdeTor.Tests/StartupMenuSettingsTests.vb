@@ -41,6 +41,7 @@ Public Class StartupMenuSettingsTests
     Public Sub IntroWizardSavesTheChosenFunctionsLocationAndNotificationsAndStartsTheirTrays()
         StandIns.StartFeedServer()
         Dim form = StandIns.MainFormForTasks()
+        StandIns.StopTasks(form)
         Dim saved_region = UserSettings.user_settings.selected_region
         Dim starter As New frmStarter
         Try
@@ -132,9 +133,10 @@ Public Class StartupMenuSettingsTests
     End Class
 
     <Fact>
-    Public Sub SettingsSaveAppliesFunctionsAndLocationAtOnceAndKeepsTheFormOpenOnABadProxyPort()
+    Public Sub SettingsSaveSwapsTheSevenDayTrayStopsUntickedOnesReloadsTheLocationAndKeepsTheFormOpenOnABadProxyPort()
         StandIns.StartFeedServer()
         Dim form = StandIns.MainFormForTasks()
+        StandIns.StopTasks(form)
         Dim saved = New List(Of Integer)(UserSettings.user_settings.selected_function)
         Dim saved_region = UserSettings.user_settings.selected_region
         Try
@@ -161,13 +163,13 @@ Public Class StartupMenuSettingsTests
             settings.chkProxyPort.Checked = False
             settings.chk_7days_detail.Checked = True
             Assert.False(settings.chk_7days.Checked)
-            settings.chk_7days.Checked = True
             settings.chk_tc_track.Checked = False
             settings.cbx_location.SelectedIndex = UserLocation.location_list.Keys.ToList().IndexOf(12)
             StandIns.ClickOn(settings.btn_save)
 
             Assert.False(settings.Visible)
             Assert.Null(form.user_settings_form)
+            Assert.Equal(2, form.sevendays_forecast_task.mode)
             Assert.Null(form.tc_track_task)
             Assert.Equal(12, UserSettings.user_settings.selected_region)
             Dim on_disk As UserSettings = Helper.ReadObject(Common.local_path & "user_setting.data")

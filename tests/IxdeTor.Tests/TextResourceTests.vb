@@ -1,4 +1,6 @@
 Public Class TextResourceTests
+    Private Shared ReadOnly English As Dictionary(Of String, String) = Helper.StringToKeyValues(IO.File.ReadAllText(IO.Path.Combine(StandIns.RepoRoot, "src", "Resources", "translate_en.txt")), "#")
+
     <Theory>
     <InlineData("en", "Settings")>
     <InlineData("tc", "設定")>
@@ -11,6 +13,7 @@ Public Class TextResourceTests
             UserLocation.ReadLocations()
             Assert.Equal(settings, Translate.translate("tsm_settings"))
             Assert.Contains("[version]", Translate.translate("msg_update"))
+            Assert.Equal(English.Keys.OrderBy(Function(k) k), Translate.translate.Keys.OrderBy(Function(k) k))
             Assert.True(UserLocation.location_list.ContainsKey(UserSettings.user_settings.selected_region))
             Assert.Equal(Enumerable.Range(1, 18), UserLocation.location_list.Keys.OrderBy(Function(k) k))
             For Each location In UserLocation.location_list.Values
