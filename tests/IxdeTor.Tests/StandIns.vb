@@ -137,6 +137,13 @@ Public Module StandIns
         GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, {EventArgs.Empty})
     End Sub
 
+    ''' <summary>
+    ''' A private field of one of the program's objects, such as a task's tray panel.
+    ''' </summary>
+    Public Function FieldOf(Of T)(ByVal target As Object, ByVal name As String) As T
+        Return CType(target.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(target), T)
+    End Function
+
     Public Function PumpUntil(ByVal done As Func(Of Boolean), Optional ByVal seconds As Integer = 20) As Boolean
         Dim deadline = DateTime.Now.AddSeconds(seconds)
         While Not done()
