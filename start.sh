@@ -2,7 +2,7 @@
 # Builds the program and starts it here under Mono with the stand-ins from stubs/: the feed
 # server (127.0.0.1:8931) and the NTP time server (UDP 127.0.0.1:123, with a hosts entry that
 # points stdtime.gov.hk at 127.0.0.1). With no display set it brings up Xvfb with a system
-# tray (trayer). Everything it started ends when the program exits.
+# tray (trayer). Everything it started ends when the program (and any restart of it) exits.
 set -e
 cd "$(dirname "$0")"
 dotnet build src/IxdeTor.vbproj -nologo -v q
@@ -20,3 +20,5 @@ fi
 export MONO_HELP_VIEWER="$PWD/stubs/help_viewer.sh"
 cd src/bin/Debug/net48
 MONO_IOMAP=all mono IxdeTor.exe
+# A language change restarts the program as a new process: keep the stand-ins until it ends too.
+while pgrep -f "bin/Debug/net48/IxdeTor.exe" > /dev/null; do sleep 1; done
