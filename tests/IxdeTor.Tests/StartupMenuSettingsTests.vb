@@ -151,6 +151,8 @@ Public Class StartupMenuSettingsTests
             Assert.True(settings.chk_7days.Checked)
             Assert.True(settings.chk_tc_track.Checked)
             Assert.Equal(UserLocation.location_list(UserSettings.user_settings.selected_region).name, settings.cbx_location.Text)
+            MainForm.varTimeZone = "tz_HKT"
+            Assert.True(StandIns.PumpUntil(Function() settings.lbl_wizard_time.Text.StartsWith(Translate.translate("tz_HKT") & " "), 3))
 
             Dim boxes = StandIns.AnswerMessageBoxes(DialogResult.OK)
             settings.chkProxyPort.Checked = True
