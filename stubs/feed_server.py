@@ -49,8 +49,6 @@ def read(*parts):
 class Handler(http.server.BaseHTTPRequestHandler):
     def do_GET(self):
         path = urllib.parse.unquote(urllib.parse.urlsplit(self.path).path).lstrip("/")
-        if ".." in path.split("/"):
-            return self.send_error(404)
         body, kind = read(path), "text/plain; charset=utf-8"
         m = re.fullmatch(r"nowcast/([-\d.]+_[-\d.]+)\.xml", path)
         if m:
