@@ -162,14 +162,6 @@ Public Class MainForm
                 SaveUserSettings()
                 tsm_5mins.Checked = False
                 tsm_15mins.Checked = True
-            ElseIf sender Is tsm_noti_show_1 OrElse sender Is tsm_noti_show_5 OrElse sender Is tsm_noti_show_10 OrElse sender Is tsm_noti_show_all Then
-                ' 0 shows every message in the notification centre.
-                user_settings.notificaiton_show = If(sender Is tsm_noti_show_1, 1, If(sender Is tsm_noti_show_5, 5, If(sender Is tsm_noti_show_10, 10, 0)))
-                SaveUserSettings()
-                tsm_noti_show_1.Checked = sender Is tsm_noti_show_1
-                tsm_noti_show_5.Checked = sender Is tsm_noti_show_5
-                tsm_noti_show_10.Checked = sender Is tsm_noti_show_10
-                tsm_noti_show_all.Checked = sender Is tsm_noti_show_all
             ElseIf sender Is tsm_tc Then
                 ' The choice is saved before a new instance is launched, and this instance then
                 ' exits through the exit branch, so the new one starts with the saved language.

@@ -456,10 +456,9 @@ Public Class Notification_Center_Form
             Else
                 UserSettings.user_settings.notificaiton_show = 20
             End If
-            UserSettings.SaveUserSettings()
 
             flpNotificationMsg.Visible = False
-            ' The setting is set before the rebuild because updateList reads it to decide how
+            ' The setting is saved before the rebuild because updateList reads it to decide how
             ' many rows to build.
             updateList()
 

@@ -256,9 +256,9 @@ Partial Public Class UserSettingsForm
 
     ''' <summary>
     ''' Copies the form's state into change_user_settings only. user_settings is updated by the
-    ''' caller. Returns False when the proxy port is not a number, so the form stays open.
+    ''' caller.
     ''' </summary>
-    Private Function KeepSettings() As Boolean
+    Private Sub KeepSettings()
         Try
             For Each key In function_process_list.Keys
                 Dim box As CheckBox = function_process_list.Item(key)
@@ -282,8 +282,8 @@ Partial Public Class UserSettingsForm
             Next
 
             If chkProxyAddress.Checked = True Then UserSettings.change_user_settings.strProxyAddress = txtProxyAddress.Text Else UserSettings.change_user_settings.strProxyAddress = ""
-            ' A non-numeric port shows a message and stops the save. An unchecked port is stored
-            ' as 1.
+            ' A non-numeric port shows a message and leaves strProxyPort as it was. An unchecked
+            ' port is stored as 1.
             If chkProxyPort.Checked = True Then
                 If IsNumeric(txtProxyPort.Text) = True Then
                     ' CInt throws on a value outside the Integer range. The Catch then logs it,
@@ -291,7 +291,6 @@ Partial Public Class UserSettingsForm
                     UserSettings.change_user_settings.strProxyPort = CInt(txtProxyPort.Text)
                 Else
                     MessageBox.Show(Translate.translate("proxy_port_error"))
-                    Return False
                 End If
             Else
                 UserSettings.change_user_settings.strProxyPort = 1
@@ -312,8 +311,7 @@ Partial Public Class UserSettingsForm
         Catch ex As Exception
             Helper.WriteToErrorLog("ERROR", " UserSettingsForm_Form", ex.ToString)
         End Try
-        Return True
-    End Function
+    End Sub
 
     Private Sub btn_Click(sender As Object, e As EventArgs) Handles btn_cancel.Click, btn_save.Click
         ' Both buttons share this handler, and sender is compared by reference to tell them apart.
@@ -330,7 +328,7 @@ Partial Public Class UserSettingsForm
         End If
         Try
             If sender Is btn_save Then
-                If Not KeepSettings() Then Return
+                KeepSettings()
 
                 Dim location_changed As Boolean = False
                 ' The change is detected by comparing the pending settings with the current ones.

@@ -123,10 +123,10 @@ Public Class frmStarter
                 End If
             Next
 
-            ' With no location selected the index is -1 and Values throws. The catch then leaves
-            ' selected_region unchanged, but the function ids above are already applied.
             UserSettings.change_user_settings.notificaiton_pop = Me.chkWxwarnPopup.Checked
             UserSettings.change_user_settings.notificaiton_sound = Me.chkWxwarnSound.Checked
+            ' With no location selected the index is -1 and Values throws. The catch then leaves
+            ' selected_region unchanged, but the function ids above are already applied.
             UserSettings.change_user_settings.selected_region = UserLocation.location_list.Values(Me.cbx_location.SelectedIndex).id
 
 

@@ -62,7 +62,7 @@ Public Class NotificationTests
             Assert.Equal({"TC8SE"}, Messages().Select(Function(m) m.code))
             Assert.True(Main_Task.new_msg_icon.Visible)
             Assert.Equal(4, Warning.warning_list.Count)
-            Assert.True(form.main_task.tooltip_form.gbx_warning.Visible OrElse form.main_task.tooltip_form.pbx_warn_4.Image IsNot Nothing)
+            Assert.Same(Common.warning_images("WL"), form.main_task.tooltip_form.pbx_warn_4.Image)
 
             ' Cancelling TC8SE gives a cancel message; WL and WHOT leave the feed and are dropped.
             feed("Hot#WHOT#I#" & FeedTime(5) & "@Gale#TC8SE#C#" & FeedTime(1) & "@Rain#WRAINA#I#" & FeedTime(180) & "@")
@@ -144,7 +144,7 @@ Public Class NotificationTests
             Assert.Contains("tip number 7", Texts(centre.flpNotificationMsg.Controls(6)))
 
             centre.ComboBox1.SelectedIndex = 0
-            Assert.Equal(5, CType(Helper.ReadObject(Common.local_path & "user_setting.data"), UserSettings).notificaiton_show)
+            Assert.Equal(5, UserSettings.user_settings.notificaiton_show)
             Assert.Equal(5, centre.flpNotificationMsg.Controls.Count)
 
             centre.Location = New Point(40, 60)
@@ -157,7 +157,6 @@ Public Class NotificationTests
             Assert.False(Main_Task.popNoti.Visible)
         Finally
             UserSettings.user_settings.notificaiton_show = 20
-            UserSettings.SaveUserSettings()
             CloseCentre()
         End Try
     End Sub

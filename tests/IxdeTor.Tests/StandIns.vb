@@ -2,6 +2,8 @@ Imports System.Diagnostics
 Imports System.IO
 Imports System.Reflection
 
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' Starts the stand-ins from stubs/ once for the whole test run, on the addresses the config
 ''' resource names, and pumps the UI thread while the program's own task threads work.

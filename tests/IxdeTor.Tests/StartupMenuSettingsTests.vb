@@ -133,7 +133,7 @@ Public Class StartupMenuSettingsTests
     End Class
 
     <Fact>
-    Public Sub SettingsSaveSwapsTheSevenDayTrayStopsUntickedOnesReloadsTheLocationAndKeepsTheFormOpenOnABadProxyPort()
+    Public Sub SettingsSaveSwapsTheSevenDayTrayStopsUntickedOnesReloadsTheLocationAndKeepsTheProxyPortWhenItIsNotANumber()
         StandIns.StartFeedServer()
         Dim form = StandIns.MainFormForTasks()
         StandIns.StopTasks(form)
@@ -155,20 +155,18 @@ Public Class StartupMenuSettingsTests
             Assert.True(StandIns.PumpUntil(Function() settings.lbl_wizard_time.Text.StartsWith(Translate.translate("tz_HKT") & " "), 3))
 
             Dim boxes = StandIns.AnswerMessageBoxes(DialogResult.OK)
+            Dim saved_port = UserSettings.user_settings.strProxyPort
             settings.chkProxyPort.Checked = True
             settings.txtProxyPort.Text = "port"
-            StandIns.ClickOn(settings.btn_save)
-            StandIns.PumpUntil(Function() boxes.Count > 0, 5)
-            Assert.Equal(Translate.translate("proxy_port_error"), boxes.Single())
-            Assert.True(settings.Visible)
-
-            settings.chkProxyPort.Checked = False
             settings.chk_7days_detail.Checked = True
             Assert.False(settings.chk_7days.Checked)
             settings.chk_tc_track.Checked = False
             settings.cbx_location.SelectedIndex = UserLocation.location_list.Keys.ToList().IndexOf(12)
             StandIns.ClickOn(settings.btn_save)
+            StandIns.PumpUntil(Function() boxes.Count > 0, 5)
+            Assert.Equal(Translate.translate("proxy_port_error"), boxes.Single())
 
+            Assert.Equal(saved_port, UserSettings.user_settings.strProxyPort)
             Assert.False(settings.Visible)
             Assert.Null(form.user_settings_form)
             Assert.Equal(2, form.sevendays_forecast_task.mode)
@@ -188,17 +186,9 @@ Public Class StartupMenuSettingsTests
     End Sub
 
     <Fact>
-    Public Sub MenuSetsNotificationCountRefreshAndOnlineState()
+    Public Sub MenuSetsRefreshAndOnlineState()
         Dim form = StandIns.MainFormForTasks()
         Try
-            form.tsm_noti_show_10.PerformClick()
-            Assert.Equal(10, UserSettings.user_settings.notificaiton_show)
-            Assert.True(form.tsm_noti_show_10.Checked)
-            form.tsm_noti_show_all.PerformClick()
-            Assert.Equal(0, UserSettings.user_settings.notificaiton_show)
-            Assert.False(form.tsm_noti_show_10.Checked)
-            Assert.True(form.tsm_noti_show_all.Checked)
-
             form.tsm_15mins.PerformClick()
             Assert.Equal(15, CType(Helper.ReadObject(Common.local_path & "user_setting.data"), UserSettings).refresh_interval)
             Assert.True(form.tsm_15mins.Checked)
@@ -208,8 +198,6 @@ Public Class StartupMenuSettingsTests
         Finally
             form.tsm_online.PerformClick()
             form.tsm_5mins.PerformClick()
-            UserSettings.user_settings.notificaiton_show = 20
-            UserSettings.SaveUserSettings()
             StandIns.StopTasks(form)
         End Try
         Assert.True(Common.is_online)
