@@ -18,6 +18,7 @@ if [ -z "${DISPLAY:-}" ]; then
     trayer --edge bottom --align right --widthtype pixel --width 240 --height 28 >/dev/null 2>&1 & pids+=($!)
 fi
 export MONO_HELP_VIEWER="$PWD/stubs/help_viewer.sh"
+[ -e /dev/snd ] || export ALSA_CONFIG_PATH="$PWD/stubs/asound.conf"
 cd src/bin/Debug/net48
 MONO_IOMAP=all mono IxdeTor.exe
 # A language change restarts the program as a new process: keep the stand-ins until it ends too.
