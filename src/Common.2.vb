@@ -44,7 +44,8 @@ Public Class UserSettings
         refresh_interval = 5
         If IO.File.Exists(Environment.CurrentDirectory + "\lang.ini") = True Then
             Dim langInit As New StreamReader(Environment.CurrentDirectory + "\lang.ini")
-            Dim langRead As String = langInit.ReadLine().Trim()
+            Dim langRead As String = If(langInit.ReadLine(), "").Trim()
+            langInit.Close()
             If langRead = "tc" Then
                 selected_language = "tc"
             ElseIf langRead = "sc" Then

@@ -57,7 +57,7 @@ Public Class Helper
                 Continue For
             End If
             Try
-                Dim columns() As String = line.Split("#")
+                Dim columns() As String = line.Split(New Char() {"#"c}, 2)
                 data.Add(columns(0), columns(1))
             Catch ex As Exception
                 Dim msg As String = ex.Message & ex.StackTrace

@@ -337,6 +337,7 @@ Public Class MainForm
 
                 Dim newReader As New StreamReader(Environment.CurrentDirectory + "\lang.ini")
                 Dim currlang As String = newReader.ReadToEnd().ToString.Trim
+                newReader.Close()
 
 
                 If currlang = "tc" Then
@@ -690,7 +691,7 @@ Public Class MainForm
 
             Dim addresses As IPAddress() = Dns.GetHostEntry(ntpServer).AddressList
             Dim ipEndPoint As New IPEndPoint(addresses(0), 123)
-            Dim socket As New Socket(AddressFamily.InterNetwork, SocketType.Dgram, ProtocolType.Udp)
+            Dim socket As New Socket(ipEndPoint.AddressFamily, SocketType.Dgram, ProtocolType.Udp)
             WriteToErrorLog("tracker", "get_netwrokTime-socket.Connect", "Start")
 
 

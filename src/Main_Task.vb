@@ -155,7 +155,8 @@ Public Class Main_Task
                     second = 0
                     'verify if network is online
                     If Not is_online Then
-                        second += 1000
+                        ' Kept due, so the download runs as soon as the network is back.
+                        second = refresh_interval
                         Threading.Thread.Sleep(1000)
                     Else
                         Try

@@ -307,7 +307,7 @@ Public Partial Class Main_ToolTip_Form
             Dim varTimeDiff As Long = MainForm.varTimeDiff
             Dim varTimeZone As String = MainForm.varTimeZone
             ' Shows UTC shifted by varTimeDiff seconds; 28800 gives UTC + 8 h.
-            lbl_HKOtime.Text = (TimeOfDay.ToUniversalTime.AddSeconds(varTimeDiff)).ToString("HH:mm", Common.format) + " " + varTimeZone
+            lbl_HKOtime.Text = (Now.ToUniversalTime.AddSeconds(varTimeDiff)).ToString("HH:mm", Common.format) + " " + varTimeZone
         Catch ex As Exception
 
         End Try

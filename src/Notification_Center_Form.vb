@@ -143,6 +143,8 @@ Public Class Notification_Center_Form
             ' An empty list shows a single placeholder label and uses a fixed height of 70.
             If Main_Task.Notification_message_List.Count <= 0 Then
 
+                ' A new label each time, as the rebuild above disposed the last one.
+                blankMsg = New Label
                 With blankMsg
                     .Text = Translate.translate("txt_no_msg")
                     .TextAlign = ContentAlignment.TopCenter
@@ -444,6 +446,7 @@ Public Class Notification_Center_Form
 
         Me.Invalidate(False)
         flpNotificationMsg.SuspendLayout()
+        flpNotificationMsg.ResumeLayout()
 
     End Sub
 

@@ -177,8 +177,8 @@ Public Class Radar_Task
                         urlAddress = Nothing
                         Threading.Thread.Sleep(100)
                     Catch ex As Exception
-                        If Common.wc IsNot Nothing Then
-                            Common.wc.Dispose()
+                        If wc IsNot Nothing Then
+                            wc.Dispose()
                         End If
                         download_item = Nothing
                         url = Nothing

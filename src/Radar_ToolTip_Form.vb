@@ -246,7 +246,7 @@ Public Class Radar_ToolTip_Form
 		End Try
 	End Sub
 
-	Private Sub tab_page_changed(sender As Object, e As EventArgs) Handles tab_menu.TabIndexChanged
+	Private Sub tab_page_changed(sender As Object, e As EventArgs) Handles tab_menu.SelectedIndexChanged
 		tmr_task.Start()
 		is_play = True
 		pbx_play.Image = My.Resources.pause

@@ -194,9 +194,10 @@ Public Class RainFallNowcast_Task
                     ' of 600100, then 600200, and so on.
                     Thread.Sleep(time_interval)
                 Catch ex As Exception
-                    ' Setting time_interval equal to notify_interval passes the wait check, so the
-                    ' download is retried after about 5 seconds.
-                    time_interval = notify_interval
+                    ' Setting time_interval back to the full refresh period passes the wait check,
+                    ' so the download is retried after about 5 seconds, and later sleeps stay a full
+                    ' period.
+                    time_interval = UserSettings.user_settings.refresh_interval * 1000 * 60
                     Thread.Sleep(5000)
                     Helper.WriteToErrorLog("Error", "RainFallNowcast_Task Retrying", ex.ToString())
                 End Try

@@ -24,15 +24,23 @@ Public Class RetryForm
 
         If Not Directory.Exists(Common.local_path & "update\") Then Directory.CreateDirectory(Common.local_path & "update\")
         AddHandler wc.DownloadProgressChanged, AddressOf wc_DownloadProgressChanged
+        AddHandler wc.DownloadFileCompleted, AddressOf wc_DownloadFileCompleted
         wc.DownloadFileAsync(New Uri(download_path), Me.local_file)
     End Sub
 
     Private Sub wc_DownloadProgressChanged(sender As Object, e As System.Net.DownloadProgressChangedEventArgs)
         progress_download.Value = e.ProgressPercentage
-        If e.ProgressPercentage = 100 Then
-            If Not tmr_wait.Enabled Then tmr_wait.Start()
-        End If
+    End Sub
 
+    ' The installer starts only once the whole file has arrived; a failed download says so and
+    ' closes the form.
+    Private Sub wc_DownloadFileCompleted(sender As Object, e As System.ComponentModel.AsyncCompletedEventArgs)
+        If e.Error Is Nothing AndAlso Not e.Cancelled Then
+            If Not tmr_wait.Enabled Then tmr_wait.Start()
+        Else
+            MessageBox.Show(Translate.translate("connection_error"))
+            Me.Close()
+        End If
     End Sub
 
     Private Sub tmr_wait_Tick(sender As Object, e As EventArgs) Handles tmr_wait.Tick

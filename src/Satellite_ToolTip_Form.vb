@@ -228,7 +228,7 @@ Public Class Satellite_ToolTip_Form
         Me.tmr_task.Start()
     End Sub
 
-    Private Sub tab_page_changed(sender As Object, e As EventArgs) Handles tab_menu.TabIndexChanged
+    Private Sub tab_page_changed(sender As Object, e As EventArgs) Handles tab_menu.SelectedIndexChanged
         Me.tmr_task.Start()
         is_play = True
         Me.pbx_play.Image = My.Resources.pause

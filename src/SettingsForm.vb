@@ -317,7 +317,8 @@ Public Class SettingsForm
             End If
 
             '--- LOCATION AND RAINFC_TIME----
-            UserSettings.change_user_settings.selected_region = UserLocation.location_list.Values(cbx_location.SelectedIndex).id
+            ' With no location selected the stored region stays.
+            If cbx_location.SelectedIndex >= 0 Then UserSettings.change_user_settings.selected_region = UserLocation.location_list.Values(cbx_location.SelectedIndex).id
             ' Stored as the list position, matching SetRainfc_time.
             UserSettings.change_user_settings.selected_rainfc_time = cbx_rainfc_time.SelectedIndex
 

@@ -112,10 +112,10 @@ Public Class SevenDaysForecast_Task
                 Else
                     total_time_count = 0
 
-                    ' While offline, the counter was just reset to 0, so the next check waits a
-                    ' full interval.
+                    ' While offline, the counter is kept due, so the download runs as soon as
+                    ' the network is back.
                     If Common.is_online = False Then
-                        total_time_count += 100
+                        total_time_count = interval
                         System.Threading.Thread.Sleep(100)
                     Else
                         Try

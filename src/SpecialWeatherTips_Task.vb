@@ -51,11 +51,11 @@ Public Class SpecialWeatherTips_Task
                     current_time += 100
                     Threading.Thread.Sleep(100)
                 Else
-                    ' When offline, counting restarts from zero, so the next try comes one full
-                    ' interval later.
+                    ' When offline, the count is kept due, so the next try comes as soon as the
+                    ' network is back.
                     current_time = 0
                     If Not Common.is_online Then
-                        current_time += 100
+                        current_time = new_time
                         Threading.Thread.Sleep(100)
                     Else
                         'wait for main_form ready

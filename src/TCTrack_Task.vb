@@ -89,8 +89,10 @@ Public Class TCTrack_Task
             End If
 
             ticks = 0
+            ' While offline the counter is kept due, so the download runs as soon as the network
+            ' is back.
             If Not is_online Then
-                ticks = ticks + 100
+                ticks = interval
                 Threading.Thread.Sleep(100)
                 Continue While
             End If

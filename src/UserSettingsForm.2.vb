@@ -299,8 +299,8 @@ Partial Public Class UserSettingsForm
             If chkPassword.Checked = True Then UserSettings.change_user_settings.strProxyPassword = txtPassword.Text Else UserSettings.change_user_settings.strProxyPassword = ""
 
             ' SelectedIndex maps straight onto location_list.Values because SetLocations filled
-            ' the combo box in that same order.
-            UserSettings.change_user_settings.selected_region = UserLocation.location_list.Values(cbx_location.SelectedIndex).id
+            ' the combo box in that same order. With no location selected the stored region stays.
+            If cbx_location.SelectedIndex >= 0 Then UserSettings.change_user_settings.selected_region = UserLocation.location_list.Values(cbx_location.SelectedIndex).id
             UserSettings.change_user_settings.selected_rainfc_time = cbx_rainfc_time.SelectedIndex
             UserSettings.change_user_settings.notificaiton_pop = chk_noti_pop.Checked
 

@@ -153,6 +153,7 @@ Partial Public Class UserSettingsForm
             Timer1.Stop()
 
         End If
+        TabPage2.ResumeLayout()
         TabPage2.Invalidate()
 
     End Sub

@@ -46,11 +46,6 @@ Public Class Warning_Task
             Dim notify_warn_list As List(Of Warning)
 
             Dim current_time As Date
-            If MainForm.varTimeZone = "tz_HKT" Then
-                current_time = Now.ToUniversalTime.AddSeconds(varTimeDiff)
-            Else
-                current_time = DateTime.Now
-            End If
 
             While (True)
                 If is_stop Then Exit While
@@ -61,12 +56,12 @@ Public Class Warning_Task
                     Threading.Thread.Sleep(100)
                     Continue While
                 End If
-                ' Reset before the online check, so when offline the next attempt comes a full
-                ' period later.
                 ts = 0
 
+                ' While offline the counter is kept due, so the next attempt comes as soon as the
+                ' network is back.
                 If Not is_online Then
-                    ts += 100
+                    ts = init_ts
                     Threading.Thread.Sleep(100)
                     Continue While
                 End If
@@ -82,6 +77,13 @@ Public Class Warning_Task
                 Try
                     data_xml = Nothing 'from list
                     notify_warn_list = Nothing
+                    ' Taken on each poll, so every request has its own address and no cached copy
+                    ' is returned.
+                    If MainForm.varTimeZone = "tz_HKT" Then
+                        current_time = Now.ToUniversalTime.AddSeconds(varTimeDiff)
+                    Else
+                        current_time = DateTime.Now
+                    End If
 
                     cwc.Encoding = New System.Text.UTF8Encoding(False)
                     data_xml = cwc.DownloadString(Config.config("warning_url_" & UserSettings.user_settings.selected_language) & "?" & current_time.ToString)
@@ -109,7 +111,7 @@ Public Class Warning_Task
                     ts += 100
                     Threading.Thread.Sleep(100)
                 Catch ex As Exception
-                    If wc IsNot Nothing Then wc.Dispose()
+                    If cwc IsNot Nothing Then cwc.Dispose()
                     data_xml = Nothing 'from list
                     notify_warn_list = Nothing
                     ' Setting ts to init_ts makes the retry follow the 5 s pause directly instead

@@ -90,9 +90,10 @@ Public Class WeatherTips_Task
                     End If
                     ts = 0
 
-                    ' ts is already 0, so when offline the next try comes a full interval later.
+                    ' While offline ts is kept due, so the next try comes as soon as the network
+                    ' is back.
                     If Not is_online Then
-                        ts += 100
+                        ts = init_ts
                         Threading.Thread.Sleep(100)
                         Continue While
                     End If

@@ -161,7 +161,7 @@ Public Class WeatherTips_ToolTip_Form
             End If
 
             ' An out-of-range tab or page falls back to the first one.
-            If selected_index > type_index Then
+            If selected_index >= content.Count Then
                 selected_index = 0
                 selected_page = 0
             ElseIf selected_page > content(selected_index).Count - 1 Then
@@ -176,9 +176,9 @@ Public Class WeatherTips_ToolTip_Form
             End Try
 
             ' Only as many dots as the tab has pages are shown, so pages after the tenth cannot be
-            ' reached.
+            ' reached. With no tab at all no dot is shown.
             For i As Integer = 0 To pbx_page_list.Count - 1
-                If i <= content(selected_index).Count - 1 Then
+                If content.Count > 0 AndAlso i <= content(selected_index).Count - 1 Then
                     If i = selected_page Then
                         pbx_page_list(i).Image = page_selected_icon_list(i)
                     Else

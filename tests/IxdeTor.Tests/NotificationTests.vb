@@ -143,9 +143,13 @@ Public Class NotificationTests
             ' The list flows bottom-up, so the newest message is the last row added.
             Assert.Contains("tip number 7", Texts(centre.flpNotificationMsg.Controls(6)))
 
+            ' A scroll of the list leaves the rows of the next rebuild laid out.
+            GetType(ScrollableControl).GetMethod("OnScroll", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(centre.pnlNotiWxWarn, {New ScrollEventArgs(ScrollEventType.SmallIncrement, 1)})
             centre.ComboBox1.SelectedIndex = 0
             Assert.Equal(5, UserSettings.user_settings.notificaiton_show)
             Assert.Equal(5, centre.flpNotificationMsg.Controls.Count)
+            StandIns.PumpUntil(Function() centre.flpNotificationMsg.Visible, 2)
+            Assert.Equal(5, centre.flpNotificationMsg.Controls.Cast(Of Control).Select(Function(c) c.Top).Distinct().Count())
 
             centre.Location = New Point(40, 60)
             GetType(Form).GetMethod("OnResizeEnd", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(centre, {EventArgs.Empty})
@@ -155,6 +159,9 @@ Public Class NotificationTests
             StandIns.ClickOn(Main_Task.popNoti.lbl_clear)
             Assert.Empty(Messages())
             Assert.False(Main_Task.popNoti.Visible)
+            CloseCentre()
+            form.tsm_Noti.PerformClick()
+            Assert.Equal(Translate.translate("txt_no_msg"), Main_Task.popNoti.flpNotificationMsg.Controls("blankMsg").Text)
         Finally
             UserSettings.user_settings.notificaiton_show = 20
             CloseCentre()

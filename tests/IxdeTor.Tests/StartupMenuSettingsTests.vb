@@ -139,12 +139,15 @@ Public Class StartupMenuSettingsTests
         StandIns.StopTasks(form)
         Dim saved = New List(Of Integer)(UserSettings.user_settings.selected_function)
         Dim saved_region = UserSettings.user_settings.selected_region
+        Dim saved_rainfc_time = UserSettings.user_settings.selected_rainfc_time
         Try
             UserSettings.user_settings.selected_function = New List(Of Integer) From {1, 4, 3, 5}
             form.TriggerTask()
             Assert.Equal(1, form.sevendays_forecast_task.mode)
             Assert.NotNull(form.tc_track_task)
 
+            ' An empty lang.ini is read as no language.
+            File.WriteAllText("lang.ini", "")
             Dim settings As New UserSettingsForm
             form.user_settings_form = settings
             settings.Show()
@@ -177,10 +180,22 @@ Public Class StartupMenuSettingsTests
             Assert.Equal(12, on_disk.selected_region)
             ' The weather is downloaded again at once for the new location (Tuen Mun, TUN).
             Assert.True(StandIns.PumpUntil(Function() form.main_task.tooltip_form.lbl_Temp.Text = "23.7"))
+
+            ' A stored region missing from the list leaves no location chosen; the rest is saved.
+            UserSettings.user_settings.selected_region = 999
+            settings = New UserSettingsForm
+            form.user_settings_form = settings
+            settings.Show()
+            settings.cbx_rainfc_time.SelectedIndex = 3
+            StandIns.ClickOn(settings.btn_save)
+            Assert.Equal(3, UserSettings.user_settings.selected_rainfc_time)
+            Assert.Equal(999, UserSettings.user_settings.selected_region)
         Finally
+            File.Delete("lang.ini")
             StandIns.StopTasks(form)
             UserSettings.user_settings.selected_function = saved
             UserSettings.user_settings.selected_region = saved_region
+            UserSettings.user_settings.selected_rainfc_time = saved_rainfc_time
             UserSettings.SaveUserSettings()
         End Try
     End Sub

@@ -33,6 +33,14 @@ Public Class TrayPanelTests
             panel.UpdateContent(Nothing, New List(Of Warning)(Warning.warning_list.Values), Nothing)
             Assert.Contains("驟雨正影響本港", panel.txt_weather_tips.Text)
             Assert.False(panel.pbx_type_4.Visible)
+            ' With no tips, warnings or forecast left, every tab goes.
+            Dim bare As New WeatherTips_ToolTip_Form
+            bare.Show()
+            bare.UpdateContent(Nothing, New List(Of Warning)(Warning.warning_list.Values), Nothing)
+            Assert.True(bare.pbx_type_1.Visible)
+            bare.UpdateContent(Nothing, New List(Of Warning), Nothing)
+            Assert.False(bare.pbx_type_1.Visible)
+            bare.Close()
         Finally
             task.StopTask()
             form.weather_tips_task = Nothing
@@ -142,6 +150,15 @@ Public Class TrayPanelTests
         Assert.Equal(paused_at, track_bar.Value)
         StandIns.ClickOn(play)
         Assert.True(StandIns.PumpUntil(Function() track_bar.Value <> paused_at, 10), "did not resume")
+        ' A tab chosen while paused plays, also when its images need no new download.
+        Dim tabs = CType(panel.Controls.Find("tab_menu", True).Single(), TabControl)
+        tabs.SelectedIndex = 1
+        Dim loading = panel.Controls.Find("lbl_loading", True).Single()
+        Assert.True(StandIns.PumpUntil(Function() Not loading.Visible, 30), "the other tab's images not downloaded")
+        StandIns.ClickOn(play)
+        tabs.SelectedIndex = 0
+        paused_at = track_bar.Value
+        Assert.True(StandIns.PumpUntil(Function() track_bar.Value <> paused_at, 10), "the tab did not play")
     End Sub
 
     <Fact>

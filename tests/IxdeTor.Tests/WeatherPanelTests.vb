@@ -4,11 +4,16 @@ Public Class WeatherPanelTests
         StandIns.StartFeedServer()
         StandIns.MainFormForTasks()
         Dim task As New Main_Task(New NotifyIcon)
+        ' Offline when the first download is due: it runs as soon as the network is back.
+        Common.is_online = False
         task.StartTask()
         Try
+            StandIns.PumpUntil(Function() False, 2)
+            Common.is_online = True
             Assert.True(StandIns.PumpUntil(Function() task.info_tooltips.pbx_weather_2.Image IsNot Nothing), "panel never updated")
             CheckPanel(task)
         Finally
+            Common.is_online = True
             task.StopTask()
         End Try
     End Sub
