@@ -91,6 +91,7 @@ Public Class UserSettings
         ' FinishSetup.
         change_user_settings.selected_warning = New List(Of String)(user_settings.selected_warning)
         change_user_settings.selected_function = New List(Of Integer)(user_settings.selected_function)
+        change_user_settings.selected_proxy = New List(Of String)(user_settings.selected_proxy)
         change_user_settings.selected_satellite_type = user_settings.selected_satellite_type
         change_user_settings.selected_radar_type = user_settings.selected_radar_type
         change_user_settings.selected_font_size = user_settings.selected_font_size

@@ -5,21 +5,21 @@ Imports System.Text
 Public Class Helper
 
     Public Shared Function ReadObject(file_name As String) As Object
-        Dim originalFile As FileStream = File.OpenRead(file_name)
+        Using originalFile As FileStream = File.OpenRead(file_name)
 
-        Dim binFormatter = New BinaryFormatter()
-        Dim obj = binFormatter.Deserialize(originalFile)
-        originalFile.Close()
-        Return obj
+            Dim binFormatter = New BinaryFormatter()
+            Dim obj = binFormatter.Deserialize(originalFile)
+            Return obj
+        End Using
     End Function
 
     Public Shared Sub WriteObject(file_name As String, obj As Object)
-        Dim originalFile As FileStream = File.OpenWrite(file_name)
-        Dim binFormatter = New BinaryFormatter()
+        Using originalFile As FileStream = File.OpenWrite(file_name)
+            Dim binFormatter = New BinaryFormatter()
 
-        binFormatter.Serialize(originalFile, obj)
+            binFormatter.Serialize(originalFile, obj)
 
-        originalFile.Close()
+        End Using
 
     End Sub
 
@@ -122,7 +122,7 @@ Public Class Helper
                     Case "SHUTDOWN"
                         log_filename = "shutdown.log"
                     Case "tracker"
-                        log_filename = "tracker_" & Now.Year.ToString() & Now.Month.ToString() & Now.Day.ToString() & ".log"
+                        log_filename = "tracker_" & Now.ToString("yyyyMMdd") & ".log"
                     Case Else
                 End Select
                 If Not Directory.Exists(Common.log_path) Then

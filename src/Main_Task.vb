@@ -603,8 +603,8 @@ Public Class Main_Task
                     If UserSettings.user_settings.selected_language = "en" Then
                         ' Cuts at the last space at or before index Length - 9, so with the 9
                         ' characters of "...(more)" the result is at most Length. With no space
-                        ' there, or with Length under 9, the call throws and the Catch returns 0,
-                        ' which comes back as the string "0".
+                        ' there, or with Length under 9, the call throws and the Catch returns the
+                        ' text uncut.
                         Fix_Back = Text.Substring(0, Text.LastIndexOf(" ", Length - 9)) & "...(more)"
                     Else
                         ' Keeps Length - 7 characters plus the 7 of "...(更多)", e.g. Length 20
@@ -617,7 +617,7 @@ Public Class Main_Task
             'return 
             Return Fix_Back
         Catch ex As Exception
-            Return 0
+            Return Fix_Back
         End Try
     End Function
 

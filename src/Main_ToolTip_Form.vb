@@ -34,6 +34,7 @@ Public Partial Class Main_ToolTip_Form
 
 
         Catch ex As Exception
+            Helper.WriteToErrorLog("ERROR", "Main_ToolTip_Form", ex.ToString)
         End Try
     End Sub
     Private Sub setupApprenece()

@@ -121,9 +121,9 @@ Public Class Radar_ToolTip_Form
 				' that lock.
 				SyncLock Radar_Task.lock
 					If IO.File.Exists(img_path) Then
-						Dim fs As New IO.FileStream(img_path, IO.FileMode.Open, IO.FileAccess.Read)
-						img = Image.FromStream(fs)
-						fs.Close()
+						Using fs As New IO.FileStream(img_path, IO.FileMode.Open, IO.FileAccess.Read)
+							img = Image.FromStream(fs)
+						End Using
 					End If
 				End SyncLock
 				' A missing file leaves the previous frame on screen.
@@ -141,9 +141,9 @@ Public Class Radar_ToolTip_Form
 			img = Nothing
 			SyncLock Radar_Task.lock
 				If IO.File.Exists(img_path) Then
-					Dim fs As New IO.FileStream(img_path, IO.FileMode.Open, IO.FileAccess.Read)
-					img = Image.FromStream(fs)
-					fs.Close()
+					Using fs As New IO.FileStream(img_path, IO.FileMode.Open, IO.FileAccess.Read)
+						img = Image.FromStream(fs)
+					End Using
 				End If
 			End SyncLock
 			If Not img Is Nothing Then
@@ -232,9 +232,9 @@ Public Class Radar_ToolTip_Form
 			img = Nothing
 			SyncLock Radar_Task.lock
 				If IO.File.Exists(img_path) Then
-					Dim fs As New IO.FileStream(img_path, IO.FileMode.Open, IO.FileAccess.Read)
-					img = Image.FromStream(fs)
-					fs.Close()
+					Using fs As New IO.FileStream(img_path, IO.FileMode.Open, IO.FileAccess.Read)
+						img = Image.FromStream(fs)
+					End Using
 				End If
 			End SyncLock
 			If Not img Is Nothing Then

@@ -178,6 +178,9 @@ Public Class Satellite_Map_Task
                                 item = Nothing
                                 item_file_url = Nothing
                                 notify_icon.Icon = My.Resources.mainmenu_satellite_btn_error
+                                ' The failed image is logged and the loop moves on to the next one.
+                                Helper.WriteToErrorLog("Error", "Satellite_Map_Task", ex.ToString)
+                                Continue While
                             End Try
 
                             ' The set is published only when its last index finishes. This relies
@@ -195,7 +198,7 @@ Public Class Satellite_Map_Task
 
                                 SyncLock download_time
                                     ' The time is set only after a whole set has been copied. A
-                                    ' set that fails partway is queued again on a later pass,
+                                    ' set whose last image fails is queued again on a later pass,
                                     ' because the 15 minute check still fails.
                                     download_time(item.type) = DateTime.Now
                                 End SyncLock

@@ -165,11 +165,11 @@ Public Class Satellite_ToolTip_Form
                 Dim filepath As String = Common.satellite_image_path & images(current_index)
                 Dim img As Image = Nothing
 
-                SyncLock Radar_Task.lock
+                SyncLock Satellite_Map_Task.lock
                     If File.Exists(filepath) Then
-                        Dim fs As FileStream = New FileStream(filepath, FileMode.Open, FileAccess.Read)
-                        img = Image.FromStream(fs)
-                        fs.Close()
+                        Using fs As FileStream = New FileStream(filepath, FileMode.Open, FileAccess.Read)
+                            img = Image.FromStream(fs)
+                        End Using
                     End If
                 End SyncLock
 
@@ -192,9 +192,9 @@ Public Class Satellite_ToolTip_Form
 
             SyncLock Satellite_Map_Task.lock
                 If File.Exists(filepath1) Then
-                    Dim fs As FileStream = New FileStream(filepath1, FileMode.Open, FileAccess.Read)
-                    img1 = Image.FromStream(fs)
-                    fs.Close()
+                    Using fs As FileStream = New FileStream(filepath1, FileMode.Open, FileAccess.Read)
+                        img1 = Image.FromStream(fs)
+                    End Using
                 End If
             End SyncLock
 
@@ -310,11 +310,11 @@ Public Class Satellite_ToolTip_Form
             Dim filepath As String = Common.satellite_image_path & images(track_bar_progress.Value)
             Dim img As Image = Nothing
 
-            SyncLock Radar_Task.lock
+            SyncLock Satellite_Map_Task.lock
                 If File.Exists(filepath) Then
-                    Dim fs As FileStream = New FileStream(filepath, FileMode.Open, FileAccess.Read)
-                    img = Image.FromStream(fs)
-                    fs.Close()
+                    Using fs As FileStream = New FileStream(filepath, FileMode.Open, FileAccess.Read)
+                        img = Image.FromStream(fs)
+                    End Using
                 End If
             End SyncLock
 

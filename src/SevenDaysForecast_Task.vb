@@ -150,6 +150,7 @@ Public Class SevenDaysForecast_Task
                             ' later.
                             total_time_count = interval
                             System.Threading.Thread.Sleep(5000)
+                            Helper.WriteToErrorLog("Error", "SevenDaysForecast Task Retrying", ex.ToString())
                         End Try
                     End If
                 End If

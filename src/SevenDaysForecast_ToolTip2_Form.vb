@@ -188,7 +188,7 @@ Public Class SevenDaysForecast_ToolTip2_Form
                 ElseIf pnl_day_1.Size.Height > max_value_day_txt Then
                     adj_lbl_last_update_time_email = max_value_day_txt - pnl_day_1.Size.Height + 30
                 Else
-                    adj_lbl_last_update_time_email = pnl_day_1.Size.Height - max_value_day_txt + 30
+                    adj_lbl_last_update_time_email = max_value_day_txt - pnl_day_1.Size.Height + 30
                 End If
             Else
                 ' Non-English example: a tallest description of 80 px gives 80 - 105 = -25, so

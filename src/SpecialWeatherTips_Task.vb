@@ -84,6 +84,7 @@ Public Class SpecialWeatherTips_Task
                                 ' interval.
                                 current_time = new_time
                                 Threading.Thread.Sleep(5000)
+                                Helper.WriteToErrorLog("Error", "SpecialWeatherTips_Task Retrying", err.ToString())
                             End Try
                         End If
                     End If

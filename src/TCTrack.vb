@@ -97,6 +97,8 @@ Public Class TCTrack
                     temp_desc = Translate.translate("tc_movement_syntax")
                     If Not line_split(13).Contains("-99") AndAlso Not line_split(15).Contains("-99") Then
                         direction = String.Format("{0} {1} {2}", Translate.translate(line_split(13)), Translate.translate("or"), Translate.translate(line_split(15)))
+                    ElseIf line_split(13).Contains("-99") Then
+                        direction = Translate.translate(line_split(15))
                     Else
                         direction = Translate.translate(line_split(13))
                     End If

@@ -62,9 +62,10 @@ Public Class TCTrack_ToolTip_Form
             non_empty_num = Me.tc_track_list.Count
 
             If IO.File.Exists(tc_image_path & "tc_track.png") = True Then
-                Dim Fs As New FileStream(tc_image_path & "tc_track.png", FileMode.Open, FileAccess.Read)
-                Dim imgage As Image = Image.FromStream(Fs)
-                Fs.Close()
+                Dim imgage As Image
+                Using Fs As New FileStream(tc_image_path & "tc_track.png", FileMode.Open, FileAccess.Read)
+                    imgage = Image.FromStream(Fs)
+                End Using
                 pbx_tc_track.Image = imgage
             Else
             End If

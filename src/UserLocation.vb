@@ -32,8 +32,8 @@ Public Class UserLocation
             Dim location As New UserLocation()
             location.id = CInt(arrSplit(0))
             location.name = arrSplit(1)
-            location.lat = CDbl(arrSplit(2))
-            location.lon = CDbl(arrSplit(3))
+            location.lat = Double.Parse(arrSplit(2), Globalization.CultureInfo.InvariantCulture)
+            location.lon = Double.Parse(arrSplit(3), Globalization.CultureInfo.InvariantCulture)
             location_list.Add(location.id, location)
         Next
     End Sub

@@ -30,6 +30,7 @@ Public Class Warning_Popup_Form
 
             Dim overlay As Graphics = Graphics.FromImage(cross)
             overlay.DrawImage(My.Resources.red_cross, 0, 0, cross.Width, cross.Height)
+            overlay.Dispose()
 
             pbx_warn.Image = cross
 

@@ -195,6 +195,7 @@ Public Class WeatherTips_Task
 
             Catch ex As Exception
                 cwc.Dispose()
+                WriteToErrorLog("Error", "WeatherTips_Task", ex.ToString)
             End Try
 
         Catch ex As Exception

@@ -140,6 +140,7 @@ Public Class StartupMenuSettingsTests
         Dim saved = New List(Of Integer)(UserSettings.user_settings.selected_function)
         Dim saved_region = UserSettings.user_settings.selected_region
         Dim saved_rainfc_time = UserSettings.user_settings.selected_rainfc_time
+        Dim saved_prompt_time = RainfallNowcast.last_prompt_time
         Try
             UserSettings.user_settings.selected_function = New List(Of Integer) From {1, 4, 3, 5}
             form.TriggerTask()
@@ -196,6 +197,7 @@ Public Class StartupMenuSettingsTests
             UserSettings.user_settings.selected_function = saved
             UserSettings.user_settings.selected_region = saved_region
             UserSettings.user_settings.selected_rainfc_time = saved_rainfc_time
+            RainfallNowcast.last_prompt_time = saved_prompt_time
             UserSettings.SaveUserSettings()
         End Try
     End Sub
