@@ -51,9 +51,9 @@ Public Class SpecialWeatherTips_Task
                     current_time += 100
                     Threading.Thread.Sleep(100)
                 Else
+                    current_time = 0
                     ' When offline, the count is kept due, so the next try comes as soon as the
                     ' network is back.
-                    current_time = 0
                     If Not Common.is_online Then
                         current_time = new_time
                         Threading.Thread.Sleep(100)
