@@ -2,7 +2,7 @@ Imports System.IO
 Imports System.Net
 Imports System.Xml
 
-Public Class RetryForm
+Public Class UpdateForm
     Dim doc As XmlDocument
     Dim wc As WebClient
     Dim local_file As String
