@@ -431,18 +431,18 @@ Public Class MainForm
 
             ' Function 1 or 2 needs the seven-day task. A running task is replaced when its mode
             ' is 1 and 2 is selected, or when its mode is 2 and 1 is selected.
-            If (sevendays_forecast_task Is Nothing) AndAlso (user_settings.selected_function.Contains(1) OrElse user_settings.selected_function.Contains(2)) Then
+            If (sevendays_forecast_task Is Nothing) AndAlso (user_settings.selected_function.Contains(_7_DAYS) OrElse user_settings.selected_function.Contains(_7_DAYS_DETAIL)) Then
                 sevendays_forecast_task = New SevenDaysForecast_Task
                 sevendays_forecast_task.StartTask()
             ElseIf (Not sevendays_forecast_task Is Nothing) Then
-                If (Not user_settings.selected_function.Contains(1) AndAlso Not user_settings.selected_function.Contains(2)) Then
+                If (Not user_settings.selected_function.Contains(_7_DAYS) AndAlso Not user_settings.selected_function.Contains(_7_DAYS_DETAIL)) Then
                     sevendays_forecast_task.StopTask()
                     sevendays_forecast_task = Nothing
-                ElseIf (sevendays_forecast_task.mode = 1) AndAlso user_settings.selected_function.Contains(2) Then
+                ElseIf (sevendays_forecast_task.mode = _7_DAYS) AndAlso user_settings.selected_function.Contains(_7_DAYS_DETAIL) Then
                     sevendays_forecast_task.StopTask()
                     sevendays_forecast_task = New SevenDaysForecast_Task
                     sevendays_forecast_task.StartTask()
-                ElseIf (sevendays_forecast_task.mode = 2) AndAlso user_settings.selected_function.Contains(1) Then
+                ElseIf (sevendays_forecast_task.mode = _7_DAYS_DETAIL) AndAlso user_settings.selected_function.Contains(_7_DAYS) Then
                     sevendays_forecast_task.StopTask()
                     sevendays_forecast_task = New SevenDaysForecast_Task
                     sevendays_forecast_task.StartTask()
@@ -451,31 +451,31 @@ Public Class MainForm
 
             ' Function ids are 6 satellite, 7 radar, 5 cyclone track, 3 or 4 weather tips, and 8
             ' rainfall nowcast. A task is stopped and cleared once its id is deselected.
-            If ((satellite_task Is Nothing) AndAlso (user_settings.selected_function.Contains(6))) Then
+            If ((satellite_task Is Nothing) AndAlso (user_settings.selected_function.Contains(SATELLITE_MAP))) Then
                 satellite_task = New Satellite_Map_Task
                 satellite_task.StartTask()
-            ElseIf ((Not satellite_task Is Nothing) AndAlso (Not user_settings.selected_function.Contains(6))) Then
+            ElseIf ((Not satellite_task Is Nothing) AndAlso (Not user_settings.selected_function.Contains(SATELLITE_MAP))) Then
                 satellite_task.StopTask()
                 satellite_task = Nothing
             End If
 
-            If ((radar_task Is Nothing) AndAlso user_settings.selected_function.Contains(7)) Then
+            If ((radar_task Is Nothing) AndAlso user_settings.selected_function.Contains(RADAR_MAP)) Then
                 radar_task = New Radar_Task
                 radar_task.StartTask()
-            ElseIf ((Not radar_task Is Nothing) AndAlso (Not user_settings.selected_function.Contains(7))) Then
+            ElseIf ((Not radar_task Is Nothing) AndAlso (Not user_settings.selected_function.Contains(RADAR_MAP))) Then
                 radar_task.StopTask()
                 radar_task = Nothing
             End If
 
-            If ((tc_track_task Is Nothing) AndAlso user_settings.selected_function.Contains(5)) Then
+            If ((tc_track_task Is Nothing) AndAlso user_settings.selected_function.Contains(TC_TRACK)) Then
                 tc_track_task = New TCTrack_Task
                 tc_track_task.StartTask()
-            ElseIf ((Not tc_track_task Is Nothing) AndAlso (Not user_settings.selected_function.Contains(5))) Then
+            ElseIf ((Not tc_track_task Is Nothing) AndAlso (Not user_settings.selected_function.Contains(TC_TRACK))) Then
                 tc_track_task.StopTask()
                 tc_track_task = Nothing
             End If
             Dim hasweathertips As Boolean = False
-            If user_settings.selected_function.Contains(4) OrElse user_settings.selected_function.Contains(3) Then
+            If user_settings.selected_function.Contains(WARNING_NOTIFICATION) OrElse user_settings.selected_function.Contains(SPECIAL_WEATHER_TIPS) Then
                 hasweathertips = True
             End If
             If ((weather_tips_task Is Nothing) AndAlso hasweathertips) Then
@@ -486,10 +486,10 @@ Public Class MainForm
                 weather_tips_task = Nothing
             End If
 
-            If ((rainfall_nowcast_task Is Nothing) AndAlso user_settings.selected_function.Contains(8)) Then
+            If ((rainfall_nowcast_task Is Nothing) AndAlso user_settings.selected_function.Contains(RAINFALL_NOWCAST)) Then
                 rainfall_nowcast_task = New RainFallNowcast_Task
                 rainfall_nowcast_task.StartTask()
-            ElseIf ((Not rainfall_nowcast_task Is Nothing) AndAlso (Not user_settings.selected_function.Contains(8))) Then
+            ElseIf ((Not rainfall_nowcast_task Is Nothing) AndAlso (Not user_settings.selected_function.Contains(RAINFALL_NOWCAST))) Then
                 rainfall_nowcast_task.StopTask()
                 rainfall_nowcast_task = Nothing
             End If

@@ -67,19 +67,19 @@ Public Class SettingsForm
         chkPassword.Text = Translate.translate("chk_proxy_pwd")
 
         '--left side function--
-        function_process_list.Add(1, chk_7days)
-        function_process_list.Add(2, chk_7days_detail)
-        function_process_list.Add(3, chk_special_weather_tips)
-        function_process_list.Add(4, chk_warning_notification)
-        function_process_list.Add(5, chk_tc_track)
-        function_process_list.Add(6, chk_sattlite_map)
-        function_process_list.Add(7, chk_radar_map)
-        function_process_list.Add(8, chk_rainfall_nowcast)
-        function_process_list.Add(9, chkProxyAddress)
-        function_process_list.Add(10, chkProxyPort)
-        function_process_list.Add(11, chkUserName)
-        function_process_list.Add(12, chkPassword)
-        function_process_list.Add(13, ChkNotiPop)
+        function_process_list.Add(_7_DAYS, chk_7days)
+        function_process_list.Add(_7_DAYS_DETAIL, chk_7days_detail)
+        function_process_list.Add(SPECIAL_WEATHER_TIPS, chk_special_weather_tips)
+        function_process_list.Add(WARNING_NOTIFICATION, chk_warning_notification)
+        function_process_list.Add(TC_TRACK, chk_tc_track)
+        function_process_list.Add(SATELLITE_MAP, chk_sattlite_map)
+        function_process_list.Add(RADAR_MAP, chk_radar_map)
+        function_process_list.Add(RAINFALL_NOWCAST, chk_rainfall_nowcast)
+        function_process_list.Add(PROXY_ADDR, chkProxyAddress)
+        function_process_list.Add(PROXY_PORT, chkProxyPort)
+        function_process_list.Add(PROXY_LOGIN, chkUserName)
+        function_process_list.Add(PROXY_PWD, chkPassword)
+        function_process_list.Add(NOTI_POP, ChkNotiPop)
 
 
         '-- Warning 控制 --

@@ -43,12 +43,12 @@ Public Class SevenDaysForecast_Task
 
         ' When selected_function holds neither 1 nor 2, tooltip_form stays Nothing and mode stays
         ' 0.
-        If UserSettings.user_settings.selected_function.Contains(1) Then
-            mode = 1
+        If UserSettings.user_settings.selected_function.Contains(_7_DAYS) Then
+            mode = _7_DAYS
             tooltip_form = New SevenDaysForecast_ToolTip_Form
 
-        ElseIf UserSettings.user_settings.selected_function.Contains(2) Then
-            mode = 2
+        ElseIf UserSettings.user_settings.selected_function.Contains(_7_DAYS_DETAIL) Then
+            mode = _7_DAYS_DETAIL
             tooltip_form = New SevenDaysForecast_ToolTip2_Form
 
         End If

@@ -61,7 +61,7 @@ Public Class UserSettings
         selected_region = 4
         selected_rainfc_time = 1
         selected_warning.AddRange({"TC1", "TC3", "TCPRE8UP", "TC8_ALL", "TC9", "TC10", "WRAINA", "WRAINR", "WRAINB", "WTS", "WFNTSA", "WL", "WMSGNL_ALL", "WFROST", "WFIREY", "WFIRER", "WCOLD", "WHOT", "WTM"})
-        selected_function.AddRange({1, 4, 3})
+        selected_function.AddRange({_7_DAYS, WARNING_NOTIFICATION, SPECIAL_WEATHER_TIPS})
         selected_satellite_type = 1
         selected_radar_type = 1
         selected_font_size = NORMAL
