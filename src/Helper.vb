@@ -8,8 +8,7 @@ Public Class Helper
         Using originalFile As FileStream = File.OpenRead(file_name)
 
             Dim binFormatter = New BinaryFormatter()
-            Dim obj = binFormatter.Deserialize(originalFile)
-            Return obj
+            Return binFormatter.Deserialize(originalFile)
         End Using
     End Function
 

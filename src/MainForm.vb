@@ -89,7 +89,7 @@ Public Class MainForm
                 initStart()
             Else
                 Dim reader As New StreamReader(local_path & "\install.ini")
-                Dim currver As String = reader.ReadToEnd().ToString.Trim
+                Dim currver As String = reader.ReadToEnd().Trim
                 reader.Close()
 
 
@@ -118,8 +118,8 @@ Public Class MainForm
             TriggerTask()
             UpdateMenuState()
             Me.Visible = False
-            ' Registered after the first sync, so any later clock change re-syncs through MyEH.
-            AddHandler Microsoft.Win32.SystemEvents.TimeChanged, AddressOf MyEH
+            ' Registered after the first sync, so any later clock change re-syncs through SystemEvents_TimeChanged.
+            AddHandler Microsoft.Win32.SystemEvents.TimeChanged, AddressOf SystemEvents_TimeChanged
             WriteToErrorLog("tracker", "MainForm_Load", "End")
         Catch ex As Exception
             ' Any startup failure is logged and ends the process.
@@ -336,7 +336,7 @@ Public Class MainForm
             If System.IO.File.Exists(Environment.CurrentDirectory + "\lang.ini") Then
 
                 Dim newReader As New StreamReader(Environment.CurrentDirectory + "\lang.ini")
-                Dim currlang As String = newReader.ReadToEnd().ToString.Trim
+                Dim currlang As String = newReader.ReadToEnd().Trim
                 newReader.Close()
 
 
@@ -654,7 +654,7 @@ Public Class MainForm
     ''' Re-syncs after a clock change, using the same five-attempt loop and offset as
     ''' get_serverTime.
     ''' </summary>
-    Public Sub MyEH(ByVal sender As Object, ByVal e As EventArgs)
+    Public Sub SystemEvents_TimeChanged(ByVal sender As Object, ByVal e As EventArgs)
         Dim i As Integer = 0
         varTimeZone = "tz_LOCAL"
         While Not varTimeZone = "tz_HKT" And i < 5

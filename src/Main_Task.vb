@@ -168,11 +168,11 @@ Public Class Main_Task
                             web_client.Encoding = New System.Text.UTF8Encoding(False)
 
                             'MANNED
-                            Dim s_key = UserLocation.location_list(UserSettings.user_settings.selected_region)
-                            LocateAWSStation(s_key.lat, s_key.lon)
-                            Dim s_mapkey = aws_mapping(aws_key)
+                            Dim region_location = UserLocation.location_list(UserSettings.user_settings.selected_region)
+                            LocateAWSStation(region_location.lat, region_location.lon)
+                            Dim station_codes = aws_mapping(aws_key)
                             aws_data_downloaded = New Dictionary(Of String, String)
-                            aws_data_manned = web_client.DownloadString(Config.config("aws_data_url") + s_mapkey(0))
+                            aws_data_manned = web_client.DownloadString(Config.config("aws_data_url") + station_codes(0))
                             ' 65279 is U+FEFF, the byte order mark; stripping it keeps the first
                             ' field of the text readable by the parsers. An empty response makes
                             ' Chars(0) throw, which lands in the retry Catch below.
@@ -180,47 +180,47 @@ Public Class Main_Task
                                 aws_data_manned = aws_data_manned.Remove(0, 1)
                             End If
 
-                            aws_data_downloaded.Add(s_mapkey(0), aws_data_manned)
+                            aws_data_downloaded.Add(station_codes(0), aws_data_manned)
 
                             'AUTO
-                            If aws_data_downloaded.ContainsKey(s_mapkey(1)) Then
-                                aws_data_auto = aws_data_downloaded(s_mapkey(1))
+                            If aws_data_downloaded.ContainsKey(station_codes(1)) Then
+                                aws_data_auto = aws_data_downloaded(station_codes(1))
                             Else
-                                aws_data_auto = web_client.DownloadString(Config.config("aws_data_url") + s_mapkey(1))
+                                aws_data_auto = web_client.DownloadString(Config.config("aws_data_url") + station_codes(1))
                                 If Convert.ToInt32(aws_data_auto.Chars(0)) = 65279 Then
                                     aws_data_auto = aws_data_auto.Remove(0, 1)
                                 End If
-                                aws_data_downloaded.Add(s_mapkey(1), aws_data_auto)
+                                aws_data_downloaded.Add(station_codes(1), aws_data_auto)
                             End If
 
-                            If aws_data_downloaded.ContainsKey(s_mapkey(2)) Then
-                                aws_data_auto_mkk = aws_data_downloaded(s_mapkey(2))
+                            If aws_data_downloaded.ContainsKey(station_codes(2)) Then
+                                aws_data_auto_mkk = aws_data_downloaded(station_codes(2))
                             Else
-                                aws_data_auto_mkk = web_client.DownloadString(Config.config("aws_data_url") + s_mapkey(2))
+                                aws_data_auto_mkk = web_client.DownloadString(Config.config("aws_data_url") + station_codes(2))
                                 If Convert.ToInt32(aws_data_auto_mkk.Chars(0)) = 65279 Then
                                     aws_data_auto_mkk = aws_data_auto_mkk.Remove(0, 1)
                                 End If
-                                aws_data_downloaded.Add(s_mapkey(2), aws_data_auto_mkk)
+                                aws_data_downloaded.Add(station_codes(2), aws_data_auto_mkk)
                             End If
 
-                            If aws_data_downloaded.ContainsKey(s_mapkey(3)) Then
-                                aws_data_auto_mk = aws_data_downloaded(s_mapkey(3))
+                            If aws_data_downloaded.ContainsKey(station_codes(3)) Then
+                                aws_data_auto_mk = aws_data_downloaded(station_codes(3))
                             Else
-                                aws_data_auto_mk = web_client.DownloadString(Config.config("aws_data_url") + s_mapkey(3))
+                                aws_data_auto_mk = web_client.DownloadString(Config.config("aws_data_url") + station_codes(3))
                                 If Convert.ToInt32(aws_data_auto_mk.Chars(0)) = 65279 Then
                                     aws_data_auto_mk = aws_data_auto_mk.Remove(0, 1)
                                 End If
-                                aws_data_downloaded.Add(s_mapkey(3), aws_data_auto_mk)
+                                aws_data_downloaded.Add(station_codes(3), aws_data_auto_mk)
                             End If
 
-                            If aws_data_downloaded.ContainsKey(s_mapkey(4)) Then
-                                aws_data_auto_aws = aws_data_downloaded(s_mapkey(4))
+                            If aws_data_downloaded.ContainsKey(station_codes(4)) Then
+                                aws_data_auto_aws = aws_data_downloaded(station_codes(4))
                             Else
-                                aws_data_auto_aws = web_client.DownloadString(Config.config("aws_data_url") + s_mapkey(4))
+                                aws_data_auto_aws = web_client.DownloadString(Config.config("aws_data_url") + station_codes(4))
                                 If Convert.ToInt32(aws_data_auto_aws.Chars(0)) = 65279 Then
                                     aws_data_auto_aws = aws_data_auto_aws.Remove(0, 1)
                                 End If
-                                aws_data_downloaded.Add(s_mapkey(4), aws_data_auto_aws)
+                                aws_data_downloaded.Add(station_codes(4), aws_data_auto_aws)
                             End If
 
                             aws_rainfall_data = MergeAWSData(aws_data_manned, aws_data_auto, aws_data_auto_mkk, aws_data_auto_mk, aws_data_auto_aws)
@@ -593,10 +593,10 @@ Public Class Main_Task
         End Try
     End Function
     Public Shared Function CutOffString(ByVal Text As String, ByVal Length As Integer) As String
-        Dim Fix_Back As String
+        Dim result As String
         Try
             'if len is more than 3 chars
-            Fix_Back = Text
+            result = Text
             If String.IsNullOrEmpty(Text) = False AndAlso Length > 3 Then
                 'length of string  > requested sublength
                 If Text.Length > Length Then
@@ -605,19 +605,19 @@ Public Class Main_Task
                         ' characters of "...(more)" the result is at most Length. With no space
                         ' there, or with Length under 9, the call throws and the Catch returns the
                         ' text uncut.
-                        Fix_Back = Text.Substring(0, Text.LastIndexOf(" ", Length - 9)) & "...(more)"
+                        result = Text.Substring(0, Text.LastIndexOf(" ", Length - 9)) & "...(more)"
                     Else
                         ' Keeps Length - 7 characters plus the 7 of "...(更多)", e.g. Length 20
                         ' gives 13 + 7 = 20.
-                        Fix_Back = Text.Substring(0, Length - 7) & "...(更多)"
+                        result = Text.Substring(0, Length - 7) & "...(更多)"
                     End If
 
                 End If
             End If
             'return 
-            Return Fix_Back
+            Return result
         Catch ex As Exception
-            Return Fix_Back
+            Return result
         End Try
     End Function
 

@@ -36,7 +36,7 @@ Public Class Radar_Task
     Private last_mouse_pos As Point
     Private is_form_ready As Boolean = False
     Public is_pin As Boolean = False
-    Private selected_tab As Integer = 1
+    Private selected_tab As Integer = RADAR_64
 
     Public Sub New()
         ui_task_delegate = AddressOf UITask

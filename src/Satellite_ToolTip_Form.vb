@@ -349,11 +349,11 @@ Public Class Satellite_ToolTip_Form
     End Sub
 
     Private Sub pbx_play_MouseDown(sender As Object, e As MouseEventArgs) Handles pbx_play.MouseDown
-        pbx_play.BackColor = Color.FromArgb(CType(CType(223, Byte), Integer), CType(CType(221, Byte), Integer), CType(CType(255, Byte), Integer))
+        pbx_play.BackColor = Color.FromArgb(223, 221, 255)
     End Sub
 
     Private Sub pbx_play_MouseUp(sender As Object, e As MouseEventArgs) Handles pbx_play.MouseUp
-        pbx_play.BackColor = Color.FromArgb(CType(CType(223, Byte), Integer), CType(CType(221, Byte), Integer), CType(CType(255, Byte), Integer))
+        pbx_play.BackColor = Color.FromArgb(223, 221, 255)
     End Sub
 
     Public Sub UpdatePin(ByVal is_pin As Boolean)

@@ -181,30 +181,30 @@ Public Class SevenDaysForecast_ToolTip2_Form
                 End If
             Next
             text_graphics.Dispose()
-            Dim adj_lbl_last_update_time_email As Double = 0
+            Dim adj_desc_height As Double = 0
             If UserSettings.user_settings.selected_language = "en" Then
                 If max_value_day_txt <= 100 Then
-                    adj_lbl_last_update_time_email = -27
+                    adj_desc_height = -27
                 ElseIf pnl_day_1.Size.Height > max_value_day_txt Then
-                    adj_lbl_last_update_time_email = max_value_day_txt - pnl_day_1.Size.Height + 30
+                    adj_desc_height = max_value_day_txt - pnl_day_1.Size.Height + 30
                 Else
-                    adj_lbl_last_update_time_email = max_value_day_txt - pnl_day_1.Size.Height + 30
+                    adj_desc_height = max_value_day_txt - pnl_day_1.Size.Height + 30
                 End If
             Else
                 ' Non-English example: a tallest description of 80 px gives 80 - 105 = -25, so
                 ' each day panel shrinks to 144.
                 If max_value_day_txt <= 95 Then
-                    adj_lbl_last_update_time_email = max_value_day_txt - 105
+                    adj_desc_height = max_value_day_txt - 105
                 Else
-                    adj_lbl_last_update_time_email = max_value_day_txt - 145
+                    adj_desc_height = max_value_day_txt - 145
                 End If
             End If
             For Each x In tmp_container_day
-                x.Size = New Point(x.Size.Width, (x.Size.Height + adj_lbl_last_update_time_email))
+                x.Size = New Point(x.Size.Width, (x.Size.Height + adj_desc_height))
             Next
 
-            lbl_last_update_time.Location = New Point(lbl_last_update_time.Location.X, (lbl_last_update_time.Location.Y + adj_lbl_last_update_time_email))
-            Size = New Size(Size.Width, (Size.Height + adj_text_size + adj_lbl_last_update_time_email))
+            lbl_last_update_time.Location = New Point(lbl_last_update_time.Location.X, (lbl_last_update_time.Location.Y + adj_desc_height))
+            Size = New Size(Size.Width, (Size.Height + adj_text_size + adj_desc_height))
 
 
             btn_option1.Location = New Point(gbx_gen_sit.Location.X + gbx_gen_sit.Width - btn_option1.Width - btn_option2.Width - 5, gbx_gen_sit.Location.Y + gbx_gen_sit.Size.Height)

@@ -99,7 +99,7 @@ Public Class StartupMenuSettingsTests
         StandIns.StartTimeServer()
         Dim form = StandIns.MainFormForTasks()
         MainForm.varTimeZone = "tz_LOCAL"
-        form.MyEH(Nothing, EventArgs.Empty)
+        form.SystemEvents_TimeChanged(Nothing, EventArgs.Empty)
         Assert.Equal("tz_HKT", MainForm.varTimeZone)
         Dim offset = If(Now.IsDaylightSavingTime(), 7 * 3600, 8 * 3600)
         Assert.InRange(MainForm.varTimeDiff, offset - 5, offset + 5)
