@@ -119,13 +119,13 @@ Public Class Radar_Task
                                 End If
                             End SyncLock
 
-                            If download_item.type = Radar_64 Then
+                            If download_item.type = RADAR_64 Then
                                 url = radar_64_url
                                 imgs = radar_64_images
-                            ElseIf download_item.type = Radar_128 Then
+                            ElseIf download_item.type = RADAR_128 Then
                                 url = radar_128_url
                                 imgs = radar_128_images
-                            ElseIf download_item.type = Radar_256 Then
+                            ElseIf download_item.type = RADAR_256 Then
                                 url = radar_256_url
                                 imgs = radar_256_images
                             End If
@@ -204,7 +204,7 @@ Public Class Radar_Task
                 ' No stamp means this tab has never completed a set, so it falls through and
                 ' downloads.
                 If Not download_time.ContainsKey(Me.selected_tab) Then
-                ElseIf DateTime.Now.Subtract(download_time.Item(Me.selected_tab)).TotalMinutes < userSettings.user_settings.refresh_interval Then
+                ElseIf DateTime.Now.Subtract(download_time.Item(Me.selected_tab)).TotalMinutes < UserSettings.user_settings.refresh_interval Then
                     Return
                 End If
             End SyncLock
@@ -215,24 +215,24 @@ Public Class Radar_Task
                 ' Leftover items from a previously selected tab are dropped.
                 download_items.Clear()
                 Dim download_item As DownloadItem
-                If selected_tab = Radar_64 Then
+                If selected_tab = RADAR_64 Then
                     For i = 0 To radar_64_images.Count() - 1
                         download_item = New DownloadItem
-                        download_item.type = Radar_64
+                        download_item.type = RADAR_64
                         download_item.index = i
                         download_items.Enqueue(download_item)
                     Next
-                ElseIf selected_tab = Radar_128 Then
+                ElseIf selected_tab = RADAR_128 Then
                     For i = 0 To radar_128_images.Count() - 1
                         download_item = New DownloadItem
-                        download_item.type = Radar_128
+                        download_item.type = RADAR_128
                         download_item.index = i
                         download_items.Enqueue(download_item)
                     Next
-                ElseIf selected_tab = Radar_256 Then
+                ElseIf selected_tab = RADAR_256 Then
                     For i = 0 To radar_256_images.Count() - 1
                         download_item = New DownloadItem
-                        download_item.type = Radar_256
+                        download_item.type = RADAR_256
                         download_item.index = i
                         download_items.Enqueue(download_item)
                     Next

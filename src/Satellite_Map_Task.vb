@@ -110,8 +110,8 @@ Public Class Satellite_Map_Task
     End Sub
 
     Public Sub Task()
-        common.wc = New CustomWebClient
-        With common.wc
+        Common.wc = New CustomWebClient
+        With Common.wc
             .Encoding = New System.Text.UTF8Encoding(False)
             Dim item_url As String = Nothing
             Dim item_images() As String = Nothing
@@ -124,7 +124,7 @@ Public Class Satellite_Map_Task
                         Exit While
                     End If
                     ' While offline, polls every 100 ms without touching the queue.
-                    If Not common.is_online Then
+                    If Not Common.is_online Then
                         Thread.Sleep(100)
                         Continue While
                     End If
@@ -170,7 +170,7 @@ Public Class Satellite_Map_Task
                             Try
                                 ' Each image is first saved under a ".new" name, so the files on
                                 ' display are not overwritten while a set is still downloading.
-                                .DownloadFile(item_file_url, common.satellite_image_path & item_images(item.index) & ".new")
+                                .DownloadFile(item_file_url, Common.satellite_image_path & item_images(item.index) & ".new")
                             Catch ex As Exception
                                 .Dispose()
                                 item_url = Nothing
@@ -192,7 +192,7 @@ Public Class Satellite_Map_Task
                                 ' while it reads the image files.
                                 SyncLock lock
                                     For Each image As String In item_images
-                                        File.Copy(common.satellite_image_path & image & ".new", common.satellite_image_path & image, True)
+                                        File.Copy(Common.satellite_image_path & image & ".new", Common.satellite_image_path & image, True)
                                     Next
                                 End SyncLock
 
@@ -207,15 +207,15 @@ Public Class Satellite_Map_Task
                                 ' complete set, so the popup is not offered before any image
                                 ' exists. The flag keeps them from being attached twice.
                                 If Not Me.is_form_ready Then
-                                    common.main_form.Invoke(Me.ui_task_delegate, Satellite_Map_Task.PREPARE_TOOLTIP_FORM)
+                                    Common.main_form.Invoke(Me.ui_task_delegate, Satellite_Map_Task.PREPARE_TOOLTIP_FORM)
                                     Me.is_form_ready = True
                                 End If
 
 
                                 ' DOWNLOAD_COMPLETE restores the tray text, and then UPDATE_FORM
                                 ' reloads the popup from the newly copied files.
-                                common.main_form.Invoke(Me.ui_task_delegate, Satellite_Map_Task.DOWNLOAD_COMPLETE)
-                                common.main_form.Invoke(Me.ui_task_delegate, Satellite_Map_Task.UPDATE_FORM)
+                                Common.main_form.Invoke(Me.ui_task_delegate, Satellite_Map_Task.DOWNLOAD_COMPLETE)
+                                Common.main_form.Invoke(Me.ui_task_delegate, Satellite_Map_Task.UPDATE_FORM)
                                 ' Clears the error icon set by a failed file, but only once a full
                                 ' set has been published.
                                 notify_icon.Icon = My.Resources.mainmenu_satellite_btn
@@ -228,8 +228,8 @@ Public Class Satellite_Map_Task
                         item_file_url = Nothing
                         Thread.Sleep(100)
                     Catch ex As Exception
-                        If common.wc IsNot Nothing Then
-                            common.wc.Dispose()
+                        If Common.wc IsNot Nothing Then
+                            Common.wc.Dispose()
                         End If
                         item_url = Nothing
                         item_images = Nothing
@@ -259,7 +259,7 @@ Public Class Satellite_Map_Task
 
             ' This runs on the worker thread. Invoke blocks it until the UI has shown the loading
             ' state.
-            common.main_form.Invoke(Me.ui_task_delegate, Satellite_Map_Task.DOWNLOADING)
+            Common.main_form.Invoke(Me.ui_task_delegate, Satellite_Map_Task.DOWNLOADING)
             SyncLock download_items
                 ' Clearing drops pending items of a previously selected tab. That set never
                 ' reaches its last index, so its live files stay unchanged.
@@ -364,7 +364,7 @@ Public Class Satellite_Map_Task
         End If
 
         ' The timer fires on a thread pool thread, so hiding is marshalled to the UI thread.
-        common.main_form.Invoke(Me.hide_tooltip_form_delegate)
+        Common.main_form.Invoke(Me.hide_tooltip_form_delegate)
     End Sub
 
 
