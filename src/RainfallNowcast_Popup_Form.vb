@@ -77,7 +77,7 @@ Public Class RainfallNowcast_Popup_Form
 
 
     '=================Internal Event handler==================
-    Private Sub Warning_Popup_Form_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub RainfallNowcast_Popup_Form_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Me.Icon = My.Resources.dorteto_online
         Me.Text = Translate.translate("rn_box_title")
         btn_ok.Text = Translate.translate("btn_ok")

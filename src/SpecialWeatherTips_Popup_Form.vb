@@ -44,14 +44,14 @@ Public Class SpecialWeatherTips_Popup_Form
 
     End Sub
 
-    Private Sub Warning_Popup_Form_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub SpecialWeatherTips_Popup_Form_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Me.Icon = My.Resources.dorteto_online
 
         Me.Text = Translate.translate("swt_box_title")
         Me.btn_ok.Text = Translate.translate("btn_ok")
     End Sub
 
-    Private Sub Warning_Popup_Form_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub SpecialWeatherTips_Popup_Form_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         swt_count -= 1
         If swt_count = 0 Then
             sound_player.Stop()

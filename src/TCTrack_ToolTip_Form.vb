@@ -5,7 +5,7 @@ Public Class TCTrack_ToolTip_Form
     Dim blnTop As Boolean = True
     Dim mouse_down_loc As Point
 
-    Private Sub StormTrack_ToolTip_Form_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub TCTrack_ToolTip_Form_Load(sender As Object, e As EventArgs) Handles Me.Load
         Try
             Me.Text = Translate.translate("lbl_tc_track")
             Me.Icon = My.Resources.mainmenu_tctrack_btn

@@ -1,6 +1,6 @@
 Public Class VersionForm
 
-    Private Sub AboutForm_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub VersionForm_Load(sender As Object, e As EventArgs) Handles Me.Load
         Me.Text = Translate.translate("lblversion")
 
 

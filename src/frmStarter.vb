@@ -6,7 +6,7 @@ Public Class frmStarter
     Dim function_process_list As New Dictionary(Of Integer, CheckBox)
 
 
-    Private Sub SettingsForm_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmStarter_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
         Me.function_process_list.Add(5, Me.chk_tc_track)
         Me.function_process_list.Add(6, Me.chk_sattlite_map)
