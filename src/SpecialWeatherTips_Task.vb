@@ -114,7 +114,7 @@ Public Class SpecialWeatherTips_Task
                     For Each swt In notify_swt_list
                         ' AndAlso binds tighter than OrElse. A tip is skipped when function 3 is
                         ' off, or when it is Pre8 while function 4 and TCPRE8UP are both selected.
-                        If Not UserSettings.user_settings.selected_function.Contains(3) OrElse swt.code = "Pre8" AndAlso UserSettings.user_settings.selected_function.Contains(4) AndAlso UserSettings.user_settings.selected_warning.Contains("TCPRE8UP") Then
+                        If Not UserSettings.user_settings.selected_function.Contains(SPECIAL_WEATHER_TIPS) OrElse swt.code = "Pre8" AndAlso UserSettings.user_settings.selected_function.Contains(WARNING_NOTIFICATION) AndAlso UserSettings.user_settings.selected_warning.Contains("TCPRE8UP") Then
                             Continue For
                         End If
 

@@ -152,7 +152,7 @@ Public Class Warning_Task
                     For Each warn In notify_warn_list
                         ' Function 4 in selected_function switches warning notifications on;
                         ' without it every warning is skipped.
-                        If UserSettings.user_settings.selected_function.Contains(4) Then
+                        If UserSettings.user_settings.selected_function.Contains(WARNING_NOTIFICATION) Then
                         Else
                             Continue For
                         End If

@@ -90,7 +90,7 @@ Public Class WeatherTips_ToolTip_Form
                 For Each swt In Me.swt_list
                     ' The Pre8 tip is dropped when function 4 and the TCPRE8UP warning are both
                     ' selected.
-                    If swt.code = "Pre8" AndAlso user_settings.selected_function.Contains(4) AndAlso user_settings.selected_warning.Contains("TCPRE8UP") Then
+                    If swt.code = "Pre8" AndAlso user_settings.selected_function.Contains(WARNING_NOTIFICATION) AndAlso user_settings.selected_warning.Contains("TCPRE8UP") Then
                         Continue For
 
                     End If

@@ -8,15 +8,15 @@ Public Class frmStarter
 
     Private Sub frmStarter_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
-        Me.function_process_list.Add(5, Me.chk_tc_track)
-        Me.function_process_list.Add(6, Me.chk_sattlite_map)
-        Me.function_process_list.Add(7, Me.chk_radar_map)
-        Me.function_process_list.Add(8, Me.chk_rainfall_nowcast)
+        Me.function_process_list.Add(TC_TRACK, Me.chk_tc_track)
+        Me.function_process_list.Add(SATELLITE_MAP, Me.chk_sattlite_map)
+        Me.function_process_list.Add(RADAR_MAP, Me.chk_radar_map)
+        Me.function_process_list.Add(RAINFALL_NOWCAST, Me.chk_rainfall_nowcast)
 
-        Me.function_process_list.Add(3, Me.chk_special_weather_tips)
-        Me.function_process_list.Add(4, Me.chk_warning_notification)
-        Me.function_process_list.Add(13, Me.chkWxwarnPopup)
-        Me.function_process_list.Add(14, Me.chkWxwarnSound)
+        Me.function_process_list.Add(SPECIAL_WEATHER_TIPS, Me.chk_special_weather_tips)
+        Me.function_process_list.Add(WARNING_NOTIFICATION, Me.chk_warning_notification)
+        Me.function_process_list.Add(NOTI_POP, Me.chkWxwarnPopup)
+        Me.function_process_list.Add(NOTI_SOUND, Me.chkWxwarnSound)
 
 
         Me.Text = Translate.translate("app_name") + " " + Application.ProductVersion.Substring(0, 5)
