@@ -185,8 +185,6 @@ Public Class SevenDaysForecast_ToolTip2_Form
             If UserSettings.user_settings.selected_language = "en" Then
                 If max_value_day_txt <= 100 Then
                     adj_desc_height = -27
-                ElseIf pnl_day_1.Size.Height > max_value_day_txt Then
-                    adj_desc_height = max_value_day_txt - pnl_day_1.Size.Height + 30
                 Else
                     adj_desc_height = max_value_day_txt - pnl_day_1.Size.Height + 30
                 End If
